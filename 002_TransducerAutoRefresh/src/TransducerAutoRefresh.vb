@@ -2,8 +2,8 @@ Imports System.Threading
 Imports System.Net.Sockets
 Imports System.Text
 Imports System.Runtime.InteropServices
-Imports TransducerAutoRefresh.CallaLor
-Imports TransducerAutoRefresh.CallaLor.ZenlaRix
+Imports CallaLor
+Imports CallaLor.ZenlaRix
 
 Public Class TransducerAutoRefresh
     'This class is used to add text and code inside a list box

@@ -1,0 +1,107 @@
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Net.Sockets
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the module's stand-in (stubs/module.py) for one test, with its own command line, and
+''' gives a proxy that talks to it as the programs do.
+''' </summary>
+Public NotInheritable Class StandIn
+    Implements IDisposable
+
+    Private ReadOnly Process As Process
+
+    Public Sub New(ParamArray args() As String)
+        Dim folder As String = AppContext.BaseDirectory
+        While Not File.Exists(Path.Combine(folder, "stubs", "module.py"))
+            folder = Path.GetDirectoryName(folder.TrimEnd(Path.DirectorySeparatorChar))
+        End While
+        Dim start As New ProcessStartInfo("python3", """" & Path.Combine(folder, "stubs", "module.py") & """ " & String.Join(" ", args))
+        start.UseShellExecute = False
+        start.RedirectStandardOutput = True
+        Process = Process.Start(start)
+        Process.StandardOutput.ReadLine()
+    End Sub
+
+    ''' <summary>A proxy of the programs' own kind, pointed at the stand-in.</summary>
+    Public Function Module371x() As TransducerAutoRefresh.MSXE371x_WebReference.MSXE371x
+        Dim proxy As New TransducerAutoRefresh.MSXE371x_WebReference.MSXE371x()
+        proxy.Url = "http://127.0.0.1:5555"
+        Return proxy
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Process.Kill()
+        Process.WaitForExit()
+        Process.Dispose()
+    End Sub
+End Class
+
+''' <summary>
+''' Shows a program's form, finds its controls by name, pumps its messages and records (and
+''' closes) the message boxes it opens.
+''' </summary>
+Public NotInheritable Class FormDriver
+    Implements IDisposable
+
+    Public ReadOnly Form As Form
+    Public ReadOnly Messages As New List(Of String)
+    Private WithEvents Watcher As New Timer With {.Interval = 20}
+
+    Public Sub New(form As Form)
+        Me.Form = form
+        form.Show()
+        Application.DoEvents()
+        Watcher.Start()
+    End Sub
+
+    Public Function Control(Of T As Control)(name As String) As T
+        Return CType(Form.Controls.Find(name, True).Single(), T)
+    End Function
+
+    Public Function Text(name As String) As String
+        Return Control(Of Control)(name).Text
+    End Function
+
+    Public Sub Click(name As String)
+        Control(Of Button)(name).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub EnterAddress(address As String)
+        Dim parts() As String = address.Split("."c)
+        For i As Integer = 0 To 3
+            Control(Of TextBox)("TB_IPAddress_" & i).Text = parts(i)
+        Next
+    End Sub
+
+    ''' <summary>Pumps messages until the condition holds; False after the time is out.</summary>
+    Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Double = 10) As Boolean
+        Dim until As DateTime = DateTime.Now.AddSeconds(seconds)
+        Do
+            Application.DoEvents()
+            If condition() Then Return True
+            Threading.Thread.Sleep(5)
+        Loop While DateTime.Now < until
+        Return condition()
+    End Function
+
+    Private Sub Watcher_Tick(sender As Object, e As EventArgs) Handles Watcher.Tick
+        For Each box As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            Dim field = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If field IsNot Nothing AndAlso box.Visible Then
+                Messages.Add(CStr(field.GetValue(box)))
+                box.Close()
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Close()
+        Application.DoEvents()
+        Watcher.Dispose()
+        Form.Dispose()
+    End Sub
+End Class
