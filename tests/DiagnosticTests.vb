@@ -1,14 +1,82 @@
+Imports System.Net.Sockets
+
 Public Class DiagnosticTests
+
+    Private Shared Function Connected(ui As FormDriver) As FormDriver
+        ui.EnterAddress("127.0.0.1")
+        ui.Click("B_Connect")
+        Return ui
+    End Function
 
     <Fact>
     Public Sub ConnectListsTheModulesChannels()
-        Using module_ As New StandIn("--channels", "6"), ui As New FormDriver(New TransducerDiagnostic.TransducerDiagnostic())
-            ui.EnterAddress("127.0.0.1")
-            ui.Click("B_Connect")
+        Using module_ As New StandIn("--channels", "6"), ui = Connected(New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()))
             Dim channels = ui.Control(Of ComboBox)("LB_Channel")
             Assert.Equal({"0", "1", "2", "3", "4", "5"}, channels.Items.Cast(Of Object)().Select(Function(i) channels.GetItemText(i)).ToArray())
             Assert.True(ui.Control(Of GroupBox)("GB_SecondaryTest").Enabled)
             Assert.Empty(ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrimaryInitThenConnectionTest()
+        Using module_ As New StandIn(), ui = Connected(New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()))
+            ui.Click("B_PrimaryInitialisation")
+            ui.Click("B_PrimaryConnectionTest")
+            Assert.Equal("TransducerInitPrimaryConnectionTest OK " & Environment.NewLine &
+                         "TransducerTestPrimaryConnection OK Status : All connections OK (1)" & Environment.NewLine, ui.Text("TB_DiagnosticStatus"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrimaryShortCircuitTestAndRearm()
+        Using module_ As New StandIn("--primary-short"), ui = Connected(New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()))
+            ui.Click("B_PrimaryInitialisation")
+            ui.Click("b_PrimaryShortCircuitTest")
+            ui.Click("B_RearmPrimary")
+            Assert.EndsWith("TransducerTestPrimaryShortCircuit OK Status : Short circuit (0)" & Environment.NewLine &
+                            "TransducerRearmPrimary OK Status : Short circuit persist (0)" & Environment.NewLine, ui.Text("TB_DiagnosticStatus"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SecondaryTestsOnTheChosenChannel()
+        Using module_ As New StandIn("--open-channel", "2"), ui = Connected(New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()))
+            ui.Control(Of ComboBox)("LB_Channel").SelectedIndex = 2
+            ui.Click("B_SecondaryConnectionTest")
+            ui.Control(Of ComboBox)("LB_Channel").SelectedIndex = 1
+            ui.Click("B_SecondaryConnectionTest")
+            ui.Click("b_SecondaryShortCircuitTest")
+            Assert.Equal("TransducerTestSecondaryConnection OK Channel: Connection opent (0)" & Environment.NewLine &
+                         "TransducerTestSecondaryConnection OK Channel: Connection OK (1)" & Environment.NewLine &
+                         "TransducerTestSecondaryShortCircuit OK Channel: No short circuit (1)" & Environment.NewLine, ui.Text("TB_DiagnosticStatus"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RefusedTestShowsTheModulesErrorText()
+        Using module_ As New StandIn(), ui = Connected(New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()))
+            ui.Click("b_PrimaryShortCircuitTest")
+            Assert.Equal("TransducerTestPrimaryShortCircuit Error : -1" & Environment.NewLine & "Operation not permitted" & Environment.NewLine, ui.Text("TB_DiagnosticStatus"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EventMonitoringShowsEventsAndStopAndClosingCloseTheSocket()
+        Using module_ As New StandIn("--open-channel", "1")
+            Dim form As New TransducerDiagnostic.TransducerDiagnostic()
+            Dim socket = Function() CType(form.GetType().GetField("Socket", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form), TcpClient)
+            Using ui = Connected(New FormDriver(form))
+                ui.Click("B_StartEventMonitoring")
+                Assert.True(ui.WaitFor(Function() ui.Text("TB_EventMonitor").Contains("ioDriver event received, Status :0")))
+                Assert.StartsWith("Socket connected" & Environment.NewLine, ui.Text("TB_EventMonitor"))
+                ui.Click("B_StopEventMonitoring")
+                Assert.False(socket().Connected)
+                Assert.True(ui.Control(Of Button)("B_StartEventMonitoring").Enabled)
+                ui.Click("B_StartEventMonitoring")
+                Assert.True(socket().Connected)
+            End Using
+            Assert.False(socket().Connected)
         End Using
     End Sub
 End Class

@@ -22,7 +22,7 @@ Public NotInheritable Class StandIn
         start.UseShellExecute = False
         start.RedirectStandardOutput = True
         Process = Process.Start(start)
-        Process.StandardOutput.ReadLine()
+        If Process.StandardOutput.ReadLine() Is Nothing Then Throw New InvalidOperationException("The stand-in did not start: are its ports taken?")
     End Sub
 
     ''' <summary>A proxy of the programs' own kind, pointed at the stand-in.</summary>

@@ -414,7 +414,7 @@ Public Class TransducerDiagnostic
 
     End Sub
 
-    Private Sub New_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub New_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' EventArgs is passed as Nothing; B_StopEventMonitoring_Click does not read it.
         B_StopEventMonitoring_Click(sender, Nothing)
     End Sub
