@@ -64,9 +64,9 @@ Public Class DiagnosticTests
     <Fact>
     Public Sub EventMonitoringShowsEventsAndStopAndClosingCloseTheSocket()
         Using module_ As New StandIn("--open-channel", "1")
-            Dim form As New TransducerDiagnostic.TransducerDiagnostic()
-            Dim socket = Function() CType(form.GetType().GetField("Socket", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form), TcpClient)
-            Using ui = Connected(New FormDriver(form))
+            Dim client As TcpClient
+            Using ui = Connected(New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()))
+                Dim socket = Function() ui.Member(Of TcpClient)("Socket")
                 ui.Click("B_StartEventMonitoring")
                 Assert.True(ui.WaitFor(Function() ui.Text("TB_EventMonitor").Contains("ioDriver event received, Status :0")))
                 Assert.StartsWith("Socket connected" & Environment.NewLine, ui.Text("TB_EventMonitor"))
@@ -74,9 +74,10 @@ Public Class DiagnosticTests
                 Assert.False(socket().Connected)
                 Assert.True(ui.Control(Of Button)("B_StartEventMonitoring").Enabled)
                 ui.Click("B_StartEventMonitoring")
-                Assert.True(socket().Connected)
+                client = socket()
+                Assert.True(client.Connected)
             End Using
-            Assert.False(socket().Connected)
+            Assert.False(client.Connected)
         End Using
     End Sub
 End Class

@@ -65,6 +65,13 @@ Public NotInheritable Class FormDriver
         Return Control(Of Control)(name).Text
     End Function
 
+    ''' <summary>A member the controls do not show, such as a timer or a socket, by its name.</summary>
+    Public Function Member(Of T)(name As String) As T
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim field = Form.GetType().GetField(name, flags)
+        Return CType(If(field IsNot Nothing, field.GetValue(Form), Form.GetType().GetProperty(name, flags).GetValue(Form)), T)
+    End Function
+
     Public Sub Click(name As String)
         Control(Of Button)(name).PerformClick()
         Application.DoEvents()

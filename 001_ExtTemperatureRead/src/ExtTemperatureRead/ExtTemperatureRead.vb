@@ -205,7 +205,7 @@ Public Class ExtTemperatureRead
                 MessageBox.Show("ExternalTemperatureRead Error : " & Response.iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Else
                 'Formate Date
-                ulMilliSecond = CULng(ulTimeStampLow / 1000)
+                ulMilliSecond = CULng(ulTimeStampLow \ 1000)
                 lNanoSecond = Convert.ToUInt64((ulTimeStampLow Mod 1000))
 
                 ' D3 pads to at least three digits, so 7 is shown as 007.
