@@ -1,6 +1,5 @@
 Imports System.Diagnostics
 Imports System.IO
-Imports System.Net.Sockets
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -40,7 +39,7 @@ Public NotInheritable Class StandIn
 End Class
 
 ''' <summary>
-''' Shows a program's form, finds its controls by name, pumps its messages and records (and
+''' Shows a program's form, finds its controls by name, runs the message loop and records (and
 ''' closes) the message boxes it opens.
 ''' </summary>
 Public NotInheritable Class FormDriver
@@ -53,8 +52,8 @@ Public NotInheritable Class FormDriver
     Public Sub New(form As Form)
         Me.Form = form
         form.Show()
-        Application.DoEvents()
         Watcher.Start()
+        WaitFor(Function() True)
     End Sub
 
     Public Function Control(Of T As Control)(name As String) As T
@@ -74,7 +73,6 @@ Public NotInheritable Class FormDriver
 
     Public Sub Click(name As String)
         Control(Of Button)(name).PerformClick()
-        Application.DoEvents()
     End Sub
 
     Public Sub EnterAddress(address As String)
@@ -84,14 +82,23 @@ Public NotInheritable Class FormDriver
         Next
     End Sub
 
-    ''' <summary>Pumps messages until the condition holds; False after the time is out.</summary>
+    ''' <summary>
+    ''' Runs the message loop, as the program does, until the condition holds; False after the
+    ''' time is out.
+    ''' </summary>
     Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Double = 10) As Boolean
         Dim until As DateTime = DateTime.Now.AddSeconds(seconds)
-        Do
-            Application.DoEvents()
-            If condition() Then Return True
-            Threading.Thread.Sleep(5)
-        Loop While DateTime.Now < until
+        Dim context As New ApplicationContext()
+        Using check As New Timer With {.Interval = 10}
+            AddHandler check.Tick, Sub()
+                                       If condition() OrElse DateTime.Now > until Then
+                                           check.Stop()
+                                           context.ExitThread()
+                                       End If
+                                   End Sub
+            check.Start()
+            Application.Run(context)
+        End Using
         Return condition()
     End Function
 
@@ -107,7 +114,7 @@ Public NotInheritable Class FormDriver
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Form.Close()
-        Application.DoEvents()
+        WaitFor(Function() True)
         Watcher.Dispose()
         Form.Dispose()
     End Sub

@@ -78,6 +78,10 @@ Public Class IncCounterReadWriteClear
 
         'Counter configuration
         '---------------------
+        CounterOptions0.Add(New ListData("Hysteresus on", &H1))
+        CounterOptions0.Add(New ListData("Hysteresus off", &H0))
+        CounterOptions1.Add(New ListData("Increment", &H0))
+        CounterOptions1.Add(New ListData("Decrement", &H1))
         CounterMode.Add(New ListData("Simple mode", &H1))
         CounterMode.Add(New ListData("Double mode", &H2))
         CounterMode.Add(New ListData("Quadruple mode", &H4))
@@ -88,10 +92,6 @@ Public Class IncCounterReadWriteClear
 
         ' Both option lists are filled before LB_IC_Option is bound, because the mode handler
         ' switches between them.
-        CounterOptions0.Add(New ListData("Hysteresus on", &H1))
-        CounterOptions0.Add(New ListData("Hysteresus off", &H0))
-        CounterOptions1.Add(New ListData("Increment", &H0))
-        CounterOptions1.Add(New ListData("Decrement", &H1))
 
         LB_IC_Option.DataSource = CounterOptions0
         LB_IC_Option.DisplayMember = "Item"

@@ -1,0 +1,101 @@
+Imports System.Text.RegularExpressions
+
+Public Class CounterTests
+
+    Private Shared Function Started(ui As FormDriver) As FormDriver
+        ui.EnterAddress("127.0.0.1")
+        ui.Click("B_StartSample")
+        Return ui
+    End Function
+
+    Private Shared Function ShowsCounter(ui As FormDriver, value As String) As Boolean
+        Return ui.WaitFor(Function() Regex.IsMatch(ui.Text("L_CounterInfo"), "^Counter = " & value & " \(dec\)\. Time stamp: .+\.\d{3}\.\d{3}$"))
+    End Function
+
+    <Fact>
+    Public Sub StartShowsTheCounter()
+        Using module_ As New StandIn(), ui As New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear())
+            module_.Module371x().IncCounterInit(1, 1, 0, 0, 0, 0, 0)
+            module_.Module371x().IncCounterWrite32BitValue(77, 0)
+            ui.Control(Of ComboBox)("LB_IC_Mode").SelectedIndex = 2
+            Started(ui)
+            Assert.True(ShowsCounter(ui, "77"), ui.Text("L_CounterInfo"))
+            Assert.False(ui.Control(Of GroupBox)("GB_Counter").Enabled)
+            Assert.Empty(ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WriteThenShowsTheValue()
+        Using module_ As New StandIn(), ui = Started(New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()))
+            ui.Control(Of TextBox)("TB_IC_WriteCounter").Text = "1234"
+            ui.Click("B_IC_WriteCounter")
+            Assert.True(ShowsCounter(ui, "1234"), ui.Text("L_CounterInfo"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClearThenShowsZero()
+        Using module_ As New StandIn(), ui = Started(New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()))
+            module_.Module371x().IncCounterWrite32BitValue(99, 0)
+            Assert.True(ShowsCounter(ui, "99"))
+            ui.Click("B_IC_ClearCounter")
+            Assert.True(ShowsCounter(ui, "0"), ui.Text("L_CounterInfo"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CompareLogicInitReachesTheModuleAndReleaseFreesIt()
+        Using module_ As New StandIn(), ui = Started(New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()))
+            ui.Control(Of TextBox)("TB_IC_CompareValue").Text = "4294967295"
+            ui.Click("b_IC_InitCompare")
+            Assert.False(ui.Control(Of GroupBox)("GB_CounterCompare").Enabled)
+            ui.Click("B_IC_ReleaseCompare")
+            Assert.True(ui.Control(Of GroupBox)("GB_CounterCompare").Enabled)
+            Assert.Empty(ui.Messages)
+            Assert.Equal(-1, module_.Module371x().IncCounterDisableAndReleaseCompareLogic(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CompareValueZeroGetsTheFormsMessage()
+        Using module_ As New StandIn(), ui = Started(New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()))
+            ui.Control(Of TextBox)("TB_IC_CompareValue").Text = "0"
+            ui.Click("b_IC_InitCompare")
+            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
+            Assert.Equal({"The compare value to write must be comprised between 1 and 4294967295."}, ui.Messages)
+            Assert.True(ui.Control(Of Button)("b_IC_InitCompare").Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StopAndClosingReleaseCompareLogicAndCounter()
+        Using module_ As New StandIn()
+            Dim proxy = module_.Module371x()
+            Using ui = Started(New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()))
+                ui.Click("b_IC_InitCompare")
+                ui.Click("B_StopSample")
+                Assert.Equal(-1, proxy.IncCounterRead32BitValue(0, 0, 0).iReturnValue)
+                Assert.True(ui.Control(Of GroupBox)("GB_Counter").Enabled)
+                ui.Click("B_StartSample")
+                ui.Click("b_IC_InitCompare")
+                Assert.Empty(ui.Messages)
+            End Using
+            Assert.Equal(-1, proxy.IncCounterRead32BitValue(0, 0, 0).iReturnValue)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DirectModeSwitchesTheOptionList()
+        Using ui As New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear())
+            Dim mode = ui.Control(Of ComboBox)("LB_IC_Mode")
+            Dim options = ui.Control(Of ComboBox)("LB_IC_Option")
+            Dim shown = Function() String.Join(",", options.Items.Cast(Of Object)().Select(Function(i) options.GetItemText(i)))
+            Assert.Equal("Hysteresus on,Hysteresus off", shown())
+            mode.SelectedIndex = 3
+            Assert.Equal("Increment,Decrement", shown())
+            mode.SelectedIndex = 0
+            Assert.Equal("Hysteresus on,Hysteresus off", shown())
+        End Using
+    End Sub
+End Class
