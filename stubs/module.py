@@ -30,7 +30,7 @@ MSXE371X_NS = "http://tempuri.org/MSXE371x.xsd"
 EPERM, EBUSY, EINVAL = 1, 16, 22
 FULL_SCALE = 16777215          # 24-bit digital value
 REFRESH_HZ = 50                # auto refresh rate
-CALIBRATION_POLLS = 15         # polls a step that does not wait lasts
+CALIBRATION_POLLS = 40         # polls a step that does not wait lasts
 
 
 class ModuleError(Exception):

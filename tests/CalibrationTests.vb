@@ -1,0 +1,71 @@
+Public Class CalibrationTests
+
+    Private Shared Function Connected(ui As FormDriver) As FormDriver
+        ui.EnterAddress("127.0.0.1")
+        ui.Click("B_Connect")
+        Return ui
+    End Function
+
+    Private Shared Function Shown(box As ComboBox) As String
+        Return String.Join(",", box.Items.Cast(Of Object)().Select(Function(i) box.GetItemText(i)))
+    End Function
+
+    <Fact>
+    Public Sub ConnectListsTheTypesAndTheChannels()
+        Using module_ As New StandIn("--channels", "3"), ui = Connected(New FormDriver(New TransducerCalibration.TransducerCalibration()))
+            Assert.Equal("3", ui.Text("L_NbrOfTransducers"))
+            Assert.Equal("LVDT 2 mm,Half bridge 5 mm,LVDT 10 mm", Shown(ui.Control(Of ComboBox)("LB_TransducerList")).Replace(ChrW(0), ""))
+            Assert.Equal("All,0,1,2", Shown(ui.Control(Of ComboBox)("LB_Channel")))
+            ui.Control(Of ComboBox)("LB_TransducerList").SelectedIndex = 2
+            Assert.Contains("Range                                 : +/-10 mm", ui.Text("L_TransducerInfo"))
+            Assert.True(ui.Control(Of Button)("B_StartCalibration").Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FullRunWithNextStepAtEachPromptEndsCalibrated()
+        Using module_ As New StandIn(), ui = Connected(New FormDriver(New TransducerCalibration.TransducerCalibration()))
+            ui.Control(Of ComboBox)("LB_TransducerList").SelectedIndex = 1
+            ui.Control(Of ComboBox)("LB_Channel").SelectedIndex = 2
+            ui.Click("B_StartCalibration")
+            For prompt As Integer = 1 To 3
+                Assert.True(ui.WaitFor(Function() ui.Control(Of Button)("B_NextStep").Enabled AndAlso
+                                           Text.RegularExpressions.Regex.IsMatch(ui.Text("L_CalibrationValue"), "^Transducer position = -?\d+\.\d{4} mm$")), ui.Text("TB_CalibrationStatus"))
+                ui.Click("B_NextStep")
+            Next
+            Assert.True(ui.WaitFor(Function() ui.Text("TB_CalibrationStatus").Contains("Calibration conclude")), ui.Text("TB_CalibrationStatus"))
+            Dim nl = Environment.NewLine
+            Assert.Equal("Primary calibration started" & nl & "Primary calibration conclude" & nl &
+                         "Set the transducer connected to channel 1 to position 0 mm and click next" & nl &
+                         "Null position calibration started" & nl & "Null position calibration conclude" & nl &
+                         "Set the transducer connected to channel 1 to position 2.5mm and click next" & nl &
+                         "User position calibration started" & nl & "User position calibration conclude" & nl &
+                         "Connect only one transducer and click next" & nl &
+                         "Primary open line calibration started" & nl & "Calibration conclude" & nl, ui.Text("TB_CalibrationStatus"))
+            Assert.True(ui.Control(Of Button)("B_StartCalibration").Enabled)
+            Assert.Empty(ui.Messages)
+            Dim status, channels As ULong
+            module_.Module371x().TransducerGetTypeInformation(1, 0, Nothing, status, channels, 0, 0, 0, 0, 0, 0)
+            Assert.Equal({1UL, 2UL}, {status, channels})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BreakAndClosingEndTheRun()
+        Using module_ As New StandIn()
+            Dim status, value As ULong
+            Using ui = Connected(New FormDriver(New TransducerCalibration.TransducerCalibration()))
+                ui.Click("B_StartCalibration")
+                Assert.True(ui.WaitFor(Function() ui.Text("TB_CalibrationStatus").StartsWith("Primary calibration started")))
+                ui.Click("B_BreakCalibration")
+                Assert.True(ui.WaitFor(Function() ui.Text("TB_CalibrationStatus").EndsWith("!!!User have break the calibration")))
+                Assert.True(ui.Control(Of Button)("B_StartCalibration").Enabled)
+                Assert.False(ui.Control(Of Button)("B_BreakCalibration").Enabled)
+                ui.Click("B_StartCalibration")
+                Assert.True(ui.WaitFor(Function() ui.Text("L_CalibrationValue") <> ""))
+            End Using
+            module_.Module371x().CalibrationGetCurrentStatus(status, 0, value)
+            Assert.Equal({8UL, 1UL}, {status, value})
+        End Using
+    End Sub
+End Class
