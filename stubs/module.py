@@ -249,6 +249,8 @@ class Module:
             return []
         if op == "IncCounterInitAndEnableCompareLogic":
             value = int(p["ulValue"])
+            if self.compare is not None:
+                raise ModuleError(EBUSY)
             if value > 0xFFFFFFFF or int(p["ulMode"]) not in (0, 1):
                 raise ModuleError(EINVAL)
             self.compare = (value, int(p["ulMode"]), int(p["ulSynchroTrigger"]))

@@ -414,6 +414,10 @@ Public Class TransducerAutoRefresh
 
         Dim CounterMode As New ArrayList
 
+        CounterOptions0.Add(New ListData("Hysteresus on", 1))
+        CounterOptions0.Add(New ListData("Hysteresus off", 0))
+        CounterOptions1.Add(New ListData("Increment", 0))
+        CounterOptions1.Add(New ListData("Decrement", 1))
         CounterMode.Add(New ListData("Simple mode", 1))
         CounterMode.Add(New ListData("Double mode", 2))
         CounterMode.Add(New ListData("Quadruple mode", 4))
@@ -427,10 +431,6 @@ Public Class TransducerAutoRefresh
 
         ' Load the counter options list
 
-        CounterOptions0.Add(New ListData("Hysteresus on", 1))
-        CounterOptions0.Add(New ListData("Hysteresus off", 0))
-        CounterOptions1.Add(New ListData("Increment", 0))
-        CounterOptions1.Add(New ListData("Decrement", 1))
 
 
         LB_IC_Option.DisplayMember = "Item"
