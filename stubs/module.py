@@ -193,7 +193,7 @@ class Module:
             mask = int(p["ulChannelMask"])
             if mask == 0 or mask >> self.channels:
                 raise ModuleError(EINVAL)
-            self.refresh = {"start": time.time(), "mask": mask, "range": entry[9],
+            self.refresh = {"start": time.time(), "transducer": entry[0], "mask": mask, "range": entry[9],
                             "format": int(p["ulDataFormat"]), "average": (int(p["ulAverageMode"]), int(p["ulAverageValue"])),
                             "trigger": (int(p["ulTriggerMask"]), int(p["ulTriggerMode"]), int(p["ulHardwareTriggerEdge"]),
                                         int(p["ulHardwareTriggerCount"]), int(p["ulByTriggerNbrOfSeqToAcquire"]))}

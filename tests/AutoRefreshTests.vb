@@ -4,12 +4,6 @@ Imports CallaLor.ZenlaRix
 
 Public Class AutoRefreshTests
 
-    Private Shared Function Connected(ui As FormDriver) As FormDriver
-        ui.EnterAddress("127.0.0.1")
-        ui.Click("B_Connect")
-        Return ui
-    End Function
-
     Private Shared Sub Check(ui As FormDriver, ParamArray names() As String)
         For Each name As String In names
             ui.Control(Of CheckBox)(name).Checked = True
@@ -28,7 +22,7 @@ Public Class AutoRefreshTests
 
     <Fact>
     Public Sub ConnectListsTypesAndEnablesTheModulesChannels()
-        Using module_ As New StandIn("--channels", "3"), ui = Connected(New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()))
+        Using module_ As New StandIn("--channels", "3"), ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
             Assert.Equal("3", ui.Text("L_NbrOfTransducers"))
             Dim types = ui.Control(Of ComboBox)("LB_TransducerList")
             Assert.Equal("LVDT 2 mm,Half bridge 5 mm,LVDT 10 mm", String.Join(",", types.Items.Cast(Of Object)().Select(Function(i) types.GetItemText(i).TrimEnd(ChrW(0)))))
@@ -42,7 +36,7 @@ Public Class AutoRefreshTests
 
     <Fact>
     Public Sub SelectingATypeShowsItsInformation()
-        Using module_ As New StandIn(), ui = Connected(New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()))
+        Using module_ As New StandIn(), ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
             ui.Control(Of ComboBox)("LB_TransducerList").SelectedIndex = 1
             Assert.StartsWith("Transducer Selection Index : 2" & Environment.NewLine & "Name                                   : Half bridge 5 mm" & Environment.NewLine, ui.Text("L_TransducerInfo"))
             Assert.EndsWith("Range                                 : +/-5 mm", ui.Text("L_TransducerInfo"))
@@ -51,7 +45,7 @@ Public Class AutoRefreshTests
 
     <Fact>
     Public Sub ConfigurationRules()
-        Using module_ As New StandIn(), ui = Connected(New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()))
+        Using module_ As New StandIn(), ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
             Dim enabled = Function(name As String) ui.Control(Of Control)(name).Enabled
             Dim source = ui.Control(Of ComboBox)("LB_TriggerSource")
             Assert.False(enabled("LB_TriggerMode"))
@@ -82,7 +76,7 @@ Public Class AutoRefreshTests
 
     <Fact>
     Public Sub StartViaSoapShowsTheValues()
-        Using module_ As New StandIn("--temperature", "21.5"), ui = Connected(New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()))
+        Using module_ As New StandIn("--temperature", "21.5"), ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
             Check(ui, "CB_DataFrameTimeStamp", "CB_DataFrameTemperature", "CB_DataFrameIncCounter")
             ui.Control(Of ComboBox)("LB_T_Format").SelectedIndex = 1
             ui.Control(Of ComboBox)("LB_IC_CompareMode").SelectedIndex = 1
@@ -99,7 +93,7 @@ Public Class AutoRefreshTests
 
     <Fact>
     Public Sub StartViaTheDataServerShowsTheStreamedFrames()
-        Using module_ As New StandIn(), ui = Connected(New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()))
+        Using module_ As New StandIn(), ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
             Check(ui, "CB_DataFrameTimeStamp", "CB_DataFrameMetric", "CB_DataFrameIncCounter")
             ui.Control(Of RadioButton)("RB_DataServer").Checked = True
             ui.Click("B_StartSample")
@@ -115,7 +109,7 @@ Public Class AutoRefreshTests
     Public Sub StopAndClosingEndTheRunAndCloseTheDataSocket()
         Using module_ As New StandIn()
             Dim proxy = module_.Module371x()
-            Using ui = Connected(New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()))
+            Using ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
                 Check(ui, "CB_DataFrameTemperature", "CB_DataFrameIncCounter")
                 ui.Control(Of RadioButton)("RB_DataServer").Checked = True
                 ui.Click("B_StartSample")
@@ -135,7 +129,7 @@ Public Class AutoRefreshTests
 
     <Fact>
     Public Sub ConfigurationCheckBuildsMaskFormatAndFrameSize()
-        Using module_ As New StandIn(), ui = Connected(New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()))
+        Using module_ As New StandIn(), ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
             For channel As Integer = 0 To 3
                 ui.Control(Of CheckBox)("CB_Channel" & channel).Checked = False
             Next

@@ -1,18 +1,12 @@
 Public Class CalibrationTests
 
-    Private Shared Function Connected(ui As FormDriver) As FormDriver
-        ui.EnterAddress("127.0.0.1")
-        ui.Click("B_Connect")
-        Return ui
-    End Function
-
     Private Shared Function Shown(box As ComboBox) As String
         Return String.Join(",", box.Items.Cast(Of Object)().Select(Function(i) box.GetItemText(i)))
     End Function
 
     <Fact>
     Public Sub ConnectListsTheTypesAndTheChannels()
-        Using module_ As New StandIn("--channels", "3"), ui = Connected(New FormDriver(New TransducerCalibration.TransducerCalibration()))
+        Using module_ As New StandIn("--channels", "3"), ui = New FormDriver(New TransducerCalibration.TransducerCalibration()).AtStandIn("B_Connect")
             Assert.Equal("3", ui.Text("L_NbrOfTransducers"))
             Assert.Equal("LVDT 2 mm,Half bridge 5 mm,LVDT 10 mm", Shown(ui.Control(Of ComboBox)("LB_TransducerList")).Replace(ChrW(0), ""))
             Assert.Equal("All,0,1,2", Shown(ui.Control(Of ComboBox)("LB_Channel")))
@@ -24,7 +18,7 @@ Public Class CalibrationTests
 
     <Fact>
     Public Sub FullRunWithNextStepAtEachPromptEndsCalibrated()
-        Using module_ As New StandIn(), ui = Connected(New FormDriver(New TransducerCalibration.TransducerCalibration()))
+        Using module_ As New StandIn(), ui = New FormDriver(New TransducerCalibration.TransducerCalibration()).AtStandIn("B_Connect")
             ui.Control(Of ComboBox)("LB_TransducerList").SelectedIndex = 1
             ui.Control(Of ComboBox)("LB_Channel").SelectedIndex = 2
             ui.Click("B_StartCalibration")
@@ -54,7 +48,7 @@ Public Class CalibrationTests
     Public Sub BreakAndClosingEndTheRun()
         Using module_ As New StandIn()
             Dim status, value As ULong
-            Using ui = Connected(New FormDriver(New TransducerCalibration.TransducerCalibration()))
+            Using ui = New FormDriver(New TransducerCalibration.TransducerCalibration()).AtStandIn("B_Connect")
                 ui.Click("B_StartCalibration")
                 Assert.True(ui.WaitFor(Function() ui.Text("TB_CalibrationStatus").StartsWith("Primary calibration started")))
                 ui.Click("B_BreakCalibration")

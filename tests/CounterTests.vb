@@ -2,12 +2,6 @@ Imports System.Text.RegularExpressions
 
 Public Class CounterTests
 
-    Private Shared Function Started(ui As FormDriver) As FormDriver
-        ui.EnterAddress("127.0.0.1")
-        ui.Click("B_StartSample")
-        Return ui
-    End Function
-
     Private Shared Function ShowsCounter(ui As FormDriver, value As String) As Boolean
         Return ui.WaitFor(Function() Regex.IsMatch(ui.Text("L_CounterInfo"), "^Counter = " & value & " \(dec\)\. Time stamp: .+\.\d{3}\.\d{3}$"))
     End Function
@@ -18,7 +12,7 @@ Public Class CounterTests
             module_.Module371x().IncCounterInit(1, 1, 0, 0, 0, 0, 0)
             module_.Module371x().IncCounterWrite32BitValue(77, 0)
             ui.Control(Of ComboBox)("LB_IC_Mode").SelectedIndex = 2
-            Started(ui)
+            ui.AtStandIn("B_StartSample")
             Assert.True(ShowsCounter(ui, "77"), ui.Text("L_CounterInfo"))
             Assert.False(ui.Control(Of GroupBox)("GB_Counter").Enabled)
             Assert.Empty(ui.Messages)
@@ -27,7 +21,7 @@ Public Class CounterTests
 
     <Fact>
     Public Sub WriteThenShowsTheValue()
-        Using module_ As New StandIn(), ui = Started(New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()))
+        Using module_ As New StandIn(), ui = New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()).AtStandIn("B_StartSample")
             ui.Control(Of TextBox)("TB_IC_WriteCounter").Text = "1234"
             ui.Click("B_IC_WriteCounter")
             Assert.True(ShowsCounter(ui, "1234"), ui.Text("L_CounterInfo"))
@@ -36,7 +30,7 @@ Public Class CounterTests
 
     <Fact>
     Public Sub ClearThenShowsZero()
-        Using module_ As New StandIn(), ui = Started(New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()))
+        Using module_ As New StandIn(), ui = New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()).AtStandIn("B_StartSample")
             module_.Module371x().IncCounterWrite32BitValue(99, 0)
             Assert.True(ShowsCounter(ui, "99"))
             ui.Click("B_IC_ClearCounter")
@@ -46,7 +40,7 @@ Public Class CounterTests
 
     <Fact>
     Public Sub CompareLogicInitReachesTheModuleAndReleaseFreesIt()
-        Using module_ As New StandIn(), ui = Started(New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()))
+        Using module_ As New StandIn(), ui = New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()).AtStandIn("B_StartSample")
             ui.Control(Of TextBox)("TB_IC_CompareValue").Text = "4294967295"
             ui.Click("b_IC_InitCompare")
             Assert.False(ui.Control(Of GroupBox)("GB_CounterCompare").Enabled)
@@ -59,7 +53,7 @@ Public Class CounterTests
 
     <Fact>
     Public Sub CompareValueZeroGetsTheFormsMessage()
-        Using module_ As New StandIn(), ui = Started(New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()))
+        Using module_ As New StandIn(), ui = New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()).AtStandIn("B_StartSample")
             ui.Control(Of TextBox)("TB_IC_CompareValue").Text = "0"
             ui.Click("b_IC_InitCompare")
             Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
@@ -72,7 +66,7 @@ Public Class CounterTests
     Public Sub StopAndClosingReleaseCompareLogicAndCounter()
         Using module_ As New StandIn()
             Dim proxy = module_.Module371x()
-            Using ui = Started(New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()))
+            Using ui = New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()).AtStandIn("B_StartSample")
                 ui.Click("b_IC_InitCompare")
                 ui.Click("B_StopSample")
                 Assert.Equal(-1, proxy.IncCounterRead32BitValue(0, 0, 0).iReturnValue)

@@ -2,15 +2,9 @@ Imports System.Net.Sockets
 
 Public Class DiagnosticTests
 
-    Private Shared Function Connected(ui As FormDriver) As FormDriver
-        ui.EnterAddress("127.0.0.1")
-        ui.Click("B_Connect")
-        Return ui
-    End Function
-
     <Fact>
     Public Sub ConnectListsTheModulesChannels()
-        Using module_ As New StandIn("--channels", "6"), ui = Connected(New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()))
+        Using module_ As New StandIn("--channels", "6"), ui = New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()).AtStandIn("B_Connect")
             Dim channels = ui.Control(Of ComboBox)("LB_Channel")
             Assert.Equal({"0", "1", "2", "3", "4", "5"}, channels.Items.Cast(Of Object)().Select(Function(i) channels.GetItemText(i)).ToArray())
             Assert.True(ui.Control(Of GroupBox)("GB_SecondaryTest").Enabled)
@@ -20,7 +14,7 @@ Public Class DiagnosticTests
 
     <Fact>
     Public Sub PrimaryInitThenConnectionTest()
-        Using module_ As New StandIn(), ui = Connected(New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()))
+        Using module_ As New StandIn(), ui = New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()).AtStandIn("B_Connect")
             ui.Click("B_PrimaryInitialisation")
             ui.Click("B_PrimaryConnectionTest")
             Assert.Equal("TransducerInitPrimaryConnectionTest OK " & Environment.NewLine &
@@ -30,7 +24,7 @@ Public Class DiagnosticTests
 
     <Fact>
     Public Sub PrimaryShortCircuitTestAndRearm()
-        Using module_ As New StandIn("--primary-short"), ui = Connected(New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()))
+        Using module_ As New StandIn("--primary-short"), ui = New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()).AtStandIn("B_Connect")
             ui.Click("B_PrimaryInitialisation")
             ui.Click("b_PrimaryShortCircuitTest")
             ui.Click("B_RearmPrimary")
@@ -41,7 +35,7 @@ Public Class DiagnosticTests
 
     <Fact>
     Public Sub SecondaryTestsOnTheChosenChannel()
-        Using module_ As New StandIn("--open-channel", "2"), ui = Connected(New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()))
+        Using module_ As New StandIn("--open-channel", "2"), ui = New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()).AtStandIn("B_Connect")
             ui.Control(Of ComboBox)("LB_Channel").SelectedIndex = 2
             ui.Click("B_SecondaryConnectionTest")
             ui.Control(Of ComboBox)("LB_Channel").SelectedIndex = 1
@@ -55,7 +49,7 @@ Public Class DiagnosticTests
 
     <Fact>
     Public Sub RefusedTestShowsTheModulesErrorText()
-        Using module_ As New StandIn(), ui = Connected(New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()))
+        Using module_ As New StandIn(), ui = New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()).AtStandIn("B_Connect")
             ui.Click("b_PrimaryShortCircuitTest")
             Assert.Equal("TransducerTestPrimaryShortCircuit Error : -1" & Environment.NewLine & "Operation not permitted" & Environment.NewLine, ui.Text("TB_DiagnosticStatus"))
         End Using
@@ -65,7 +59,7 @@ Public Class DiagnosticTests
     Public Sub EventMonitoringShowsEventsAndStopAndClosingCloseTheSocket()
         Using module_ As New StandIn("--open-channel", "1")
             Dim client As TcpClient
-            Using ui = Connected(New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()))
+            Using ui = New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()).AtStandIn("B_Connect")
                 Dim socket = Function() ui.Member(Of TcpClient)("Socket")
                 ui.Click("B_StartEventMonitoring")
                 Assert.True(ui.WaitFor(Function() ui.Text("TB_EventMonitor").Contains("ioDriver event received, Status :0")))

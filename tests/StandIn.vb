@@ -75,6 +75,13 @@ Public NotInheritable Class FormDriver
         Control(Of Button)(name).PerformClick()
     End Sub
 
+    ''' <summary>Types the stand-in's address, then presses the button that connects or starts.</summary>
+    Public Function AtStandIn(button As String) As FormDriver
+        EnterAddress("127.0.0.1")
+        Click(button)
+        Return Me
+    End Function
+
     Public Sub EnterAddress(address As String)
         Dim parts() As String = address.Split("."c)
         For i As Integer = 0 To 3

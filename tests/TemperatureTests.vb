@@ -4,10 +4,8 @@ Imports System.Text.RegularExpressions
 Public Class TemperatureTests
 
     Private Shared Function Started(ui As FormDriver, format As Integer) As FormDriver
-        ui.EnterAddress("127.0.0.1")
         ui.Control(Of ComboBox)("LB_T_Format").SelectedIndex = format
-        ui.Click("B_StartSample")
-        Return ui
+        Return ui.AtStandIn("B_StartSample")
     End Function
 
     <Fact>
