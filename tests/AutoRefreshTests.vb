@@ -128,6 +128,21 @@ Public Class AutoRefreshTests
     End Sub
 
     <Fact>
+    Public Sub FailedStartClosesTheSocketAndReleasesWhatItInitialised()
+        Using module_ As New StandIn(), ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
+            Dim proxy = module_.Module371x()
+            proxy.TransducerInitAndStartAutoRefresh(1, 1, 0, 1, 0, 1, 1, 1, 1, 0, 0, 0, 0, 0, 0)
+            Check(ui, "CB_DataFrameTemperature", "CB_DataFrameIncCounter")
+            ui.Control(Of RadioButton)("RB_DataServer").Checked = True
+            ui.Click("B_StartSample")
+            Assert.Equal({"TransducerInitAndStartAutoRefresh Error : -1"}, ui.Messages)
+            Assert.Null(ui.Member(Of Socket)("SocketClient"))
+            Assert.Equal({-1, -1}, {proxy.ExternalTemperatureRead(0, 0, 0).iReturnValue, proxy.IncCounterRead32BitValue(0, 0, 0).iReturnValue})
+            Assert.True(ui.Control(Of Button)("B_StartSample").Enabled)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ConfigurationCheckBuildsMaskFormatAndFrameSize()
         Using module_ As New StandIn(), ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
             For channel As Integer = 0 To 3
