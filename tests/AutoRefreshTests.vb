@@ -24,8 +24,7 @@ Public Class AutoRefreshTests
     Public Sub ConnectListsTypesAndEnablesTheModulesChannels()
         Using module_ As New StandIn("--channels", "3"), ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
             Assert.Equal("3", ui.Text("L_NbrOfTransducers"))
-            Dim types = ui.Control(Of ComboBox)("LB_TransducerList")
-            Assert.Equal("LVDT 2 mm,Half bridge 5 mm,LVDT 10 mm", String.Join(",", types.Items.Cast(Of Object)().Select(Function(i) types.GetItemText(i).TrimEnd(ChrW(0)))))
+            Assert.Equal("LVDT 2 mm,Half bridge 5 mm,LVDT 10 mm", ui.Items("LB_TransducerList").Replace(ChrW(0), ""))
             For channel As Integer = 0 To 7
                 Dim box = ui.Control(Of CheckBox)("CB_Channel" & channel)
                 Assert.Equal({channel < 3, channel < 3}, {box.Enabled, box.Checked})

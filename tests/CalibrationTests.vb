@@ -1,15 +1,11 @@
 Public Class CalibrationTests
 
-    Private Shared Function Shown(box As ComboBox) As String
-        Return String.Join(",", box.Items.Cast(Of Object)().Select(Function(i) box.GetItemText(i)))
-    End Function
-
     <Fact>
     Public Sub ConnectListsTheTypesAndTheChannels()
         Using module_ As New StandIn("--channels", "3"), ui = New FormDriver(New TransducerCalibration.TransducerCalibration()).AtStandIn("B_Connect")
             Assert.Equal("3", ui.Text("L_NbrOfTransducers"))
-            Assert.Equal("LVDT 2 mm,Half bridge 5 mm,LVDT 10 mm", Shown(ui.Control(Of ComboBox)("LB_TransducerList")).Replace(ChrW(0), ""))
-            Assert.Equal("All,0,1,2", Shown(ui.Control(Of ComboBox)("LB_Channel")))
+            Assert.Equal("LVDT 2 mm,Half bridge 5 mm,LVDT 10 mm", ui.Items("LB_TransducerList").Replace(ChrW(0), ""))
+            Assert.Equal("All,0,1,2", ui.Items("LB_Channel"))
             ui.Control(Of ComboBox)("LB_TransducerList").SelectedIndex = 2
             Assert.Contains("Range                                 : +/-10 mm", ui.Text("L_TransducerInfo"))
             Assert.True(ui.Control(Of Button)("B_StartCalibration").Enabled)

@@ -83,8 +83,7 @@ Public Class CounterTests
     Public Sub DirectModeSwitchesTheOptionList()
         Using ui As New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear())
             Dim mode = ui.Control(Of ComboBox)("LB_IC_Mode")
-            Dim options = ui.Control(Of ComboBox)("LB_IC_Option")
-            Dim shown = Function() String.Join(",", options.Items.Cast(Of Object)().Select(Function(i) options.GetItemText(i)))
+            Dim shown = Function() ui.Items("LB_IC_Option")
             Assert.Equal("Hysteresus on,Hysteresus off", shown())
             mode.SelectedIndex = 3
             Assert.Equal("Increment,Decrement", shown())

@@ -5,8 +5,7 @@ Public Class DiagnosticTests
     <Fact>
     Public Sub ConnectListsTheModulesChannels()
         Using module_ As New StandIn("--channels", "6"), ui = New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()).AtStandIn("B_Connect")
-            Dim channels = ui.Control(Of ComboBox)("LB_Channel")
-            Assert.Equal({"0", "1", "2", "3", "4", "5"}, channels.Items.Cast(Of Object)().Select(Function(i) channels.GetItemText(i)).ToArray())
+            Assert.Equal("0,1,2,3,4,5", ui.Items("LB_Channel"))
             Assert.True(ui.Control(Of GroupBox)("GB_SecondaryTest").Enabled)
             Assert.Empty(ui.Messages)
         End Using

@@ -60,6 +60,12 @@ Public NotInheritable Class FormDriver
         Return CType(Form.Controls.Find(name, True).Single(), T)
     End Function
 
+    ''' <summary>The texts a combo box lists, joined by commas.</summary>
+    Public Function Items(name As String) As String
+        Dim box = Control(Of ComboBox)(name)
+        Return String.Join(",", box.Items.Cast(Of Object)().Select(Function(i) box.GetItemText(i)))
+    End Function
+
     Public Function Text(name As String) As String
         Return Control(Of Control)(name).Text
     End Function
