@@ -47,6 +47,7 @@ Public NotInheritable Class FormDriver
 
     Public ReadOnly Form As Form
     Public ReadOnly Messages As New List(Of String)
+    Private WhileMessageShows As Action
     Private WithEvents Watcher As New Timer With {.Interval = 20}
 
     Public Sub New(form As Form)
@@ -77,6 +78,20 @@ Public NotInheritable Class FormDriver
         Return CType(If(field IsNot Nothing, field.GetValue(Form), Form.GetType().GetProperty(name, flags).GetValue(Form)), T)
     End Function
 
+    ''' <summary>
+    ''' Watches the named timer from now on: the result tells whether it still ran while a message
+    ''' box showed. It is stopped there, so that a flood of boxes can't hang the test.
+    ''' </summary>
+    Public Function RanBehindMessages(timerName As String) As Func(Of Boolean)
+        Dim timer = Member(Of Timer)(timerName)
+        Dim ran As Boolean = False
+        WhileMessageShows = Sub()
+                                ran = ran OrElse timer.Enabled
+                                timer.Stop()
+                            End Sub
+        Return Function() ran
+    End Function
+
     Public Sub Click(name As String)
         Control(Of Button)(name).PerformClick()
     End Sub
@@ -103,11 +118,9 @@ Public NotInheritable Class FormDriver
         Dim until As DateTime = DateTime.Now.AddSeconds(seconds)
         Dim context As New ApplicationContext()
         Using check As New Timer With {.Interval = 10}
+            ' Not stopped at the first exit: a message box shown meanwhile may take the exit for its own loop.
             AddHandler check.Tick, Sub()
-                                       If condition() OrElse DateTime.Now > until Then
-                                           check.Stop()
-                                           context.ExitThread()
-                                       End If
+                                       If condition() OrElse DateTime.Now > until Then context.ExitThread()
                                    End Sub
             check.Start()
             Application.Run(context)
@@ -120,6 +133,7 @@ Public NotInheritable Class FormDriver
             Dim field = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If field IsNot Nothing AndAlso box.Visible Then
                 Messages.Add(CStr(field.GetValue(box)))
+                WhileMessageShows?.Invoke()
                 box.Close()
             End If
         Next
