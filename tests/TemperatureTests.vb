@@ -45,11 +45,26 @@ Public Class TemperatureTests
     End Sub
 
     <Fact>
-    Public Sub StartWithAnEmptyAddressFieldShowsTheFormsMessage()
+    Public Sub ReadErrorWhileSamplingShowsOneMessageAndStopsReading()
+        Using module_ As New StandIn(), ui = Started(New FormDriver(New ExtTemperatureRead.ExtTemperatureRead()), 1)
+            Dim readingBehindMessage = ui.RanBehindMessages("T_ReadValue")
+            module_.Module371x().ExternalTemperatureRelease(0)
+            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
+            Assert.Equal({"ExternalTemperatureRead Error : -1"}, ui.Messages)
+            Assert.False(readingBehindMessage())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartWithAnEmptyOrNonNumericAddressFieldShowsTheFormsMessage()
         Using ui As New FormDriver(New ExtTemperatureRead.ExtTemperatureRead())
             ui.Click("B_StartSample")
             Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
-            Assert.Equal({"The IP address you enter is not valid, please try again."}, ui.Messages)
+            ui.EnterAddress("127.0.x.1")
+            ui.Click("B_StartSample")
+            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 1))
+            Assert.Equal({"The IP address you enter is not valid, please try again.",
+                          "The IP address (part 3) you enter is not valid, please try again."}, ui.Messages)
             Assert.True(ui.Control(Of Button)("B_StartSample").Enabled)
         End Using
     End Sub

@@ -99,16 +99,17 @@ Public Class ExtTemperatureRead
 
     Private Sub B_StartSample_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_StartSample.Click
 
+        Dim ulIPPart As ULong
 
         If (TB_IPAddress_0.Text.ToString() = "") Or (TB_IPAddress_1.Text.ToString() = "") Or (TB_IPAddress_2.Text.ToString() = "") Or _
             (TB_IPAddress_3.Text.ToString() = "") Then
             MessageBox.Show("The IP address you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             ' The parts are checked in order, so only the first bad part is reported.
-            If (Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10) >= 0) And (Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10) < 256) Then
-                If (Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10) >= 0) And (Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10) < 256) Then
-                    If (Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10) >= 0) And (Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10) < 256) Then
-                        If (Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10) >= 0) And (Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10) < 256) Then
+            If ULong.TryParse(TB_IPAddress_0.Text.ToString(), ulIPPart) AndAlso (ulIPPart < 256) Then
+                If ULong.TryParse(TB_IPAddress_1.Text.ToString(), ulIPPart) AndAlso (ulIPPart < 256) Then
+                    If ULong.TryParse(TB_IPAddress_2.Text.ToString(), ulIPPart) AndAlso (ulIPPart < 256) Then
+                        If ULong.TryParse(TB_IPAddress_3.Text.ToString(), ulIPPart) AndAlso (ulIPPart < 256) Then
 
                             ' Both proxies talk to the same module on port 5555.
                             MX_Common.Url = "http://" + TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text + ":5555"
@@ -202,6 +203,9 @@ Public Class ExtTemperatureRead
             Response = MSXE371x.ExternalTemperatureRead(ulTempValue, ulTimeStampHigh, ulTimeStampLow)
 
             If Response.iReturnValue <> 0 Then
+                ' Reading stops before the box, which pumps messages and would let each tick open
+                ' another one. Stop then releases the service.
+                T_ReadValue.Enabled = False
                 MessageBox.Show("ExternalTemperatureRead Error : " & Response.iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Else
                 'Formate Date
@@ -238,6 +242,7 @@ Public Class ExtTemperatureRead
             End If
 
         Catch ex As Exception
+            T_ReadValue.Enabled = False
             MessageBox.Show("ExternalTemperatureRead Exception occur : " & ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub

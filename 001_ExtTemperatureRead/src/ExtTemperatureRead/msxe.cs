@@ -78,7 +78,8 @@ namespace ExtTemperatureRead
 
             try
             {
-                commonWeb.Url = "http://" + ip + ":5555";
+                // An IPv6 address goes in brackets, so that its colons are not read as the port.
+                commonWeb.Url = "http://" + (ip.Contains(":") ? "[" + ip + "]" : ip) + ":5555";
                 // The value is in milliseconds: an unreachable host surfaces as a WebException
                 // after about 2 s, which maps to -4.
                 commonWeb.Timeout = 2000;

@@ -50,7 +50,7 @@ namespace ExtTemperatureRead
 
             try
             {
-                sysWeb.Url = "http://" + IPAddress + ":5555";
+                sysWeb.Url = "http://" + (IPAddress.Contains(":") ? "[" + IPAddress + "]" : IPAddress) + ":5555";
                 sysWeb.Timeout = 2000;
             }
             catch (Exception)
