@@ -52,13 +52,38 @@ Public Class CounterTests
     End Sub
 
     <Fact>
-    Public Sub CompareValueZeroGetsTheFormsMessage()
+    Public Sub CompareValueZeroOrNegativeGetsTheFormsMessage()
         Using module_ As New StandIn(), ui = New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()).AtStandIn("B_StartSample")
             ui.Control(Of TextBox)("TB_IC_CompareValue").Text = "0"
             ui.Click("b_IC_InitCompare")
             Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
-            Assert.Equal({"The compare value to write must be comprised between 1 and 4294967295."}, ui.Messages)
+            ui.Control(Of TextBox)("TB_IC_CompareValue").Text = "-5"
+            ui.Click("b_IC_InitCompare")
+            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 1))
+            Assert.Equal({"The compare value to write must be comprised between 1 and 4294967295.",
+                          "The compare value to write must be comprised between 1 and 4294967295."}, ui.Messages)
             Assert.True(ui.Control(Of Button)("b_IC_InitCompare").Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartWithANegativeAddressPartShowsThatPartsMessage()
+        Using ui As New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear())
+            ui.EnterAddress("127.0.0.-1")
+            ui.Click("B_StartSample")
+            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
+            Assert.Equal({"The IP address (part 4) you enter is not valid, please try again."}, ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReadErrorWhileRunningShowsOneMessageAndStopsReading()
+        Using module_ As New StandIn(), ui = New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear()).AtStandIn("B_StartSample")
+            Dim readingBehindMessage = ui.RanBehindMessages("T_ReadValue")
+            module_.Module371x().IncCounterRelease(0)
+            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
+            Assert.Equal({"IncCounterRead32BitValue Error : -1"}, ui.Messages)
+            Assert.False(readingBehindMessage())
         End Using
     End Sub
 

@@ -139,15 +139,17 @@ Public Class IncCounterReadWriteClear
 
     Private Sub B_StartSample_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles B_StartSample.Click
 
+        Dim ulIPPart As UInt64
+
         If ((TB_IPAddress_0.Text.ToString = "") Or (TB_IPAddress_1.Text.ToString = "") Or (TB_IPAddress_2.Text.ToString = "") Or (TB_IPAddress_3.Text.ToString = "")) Then
             MessageBox.Show("The IP address you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
 
-        If ((Convert.ToUInt64(TB_IPAddress_0.Text.ToString, 10) >= 0) And (Convert.ToUInt64(TB_IPAddress_0.Text.ToString, 10) < 256)) Then
-            If ((Convert.ToUInt64(TB_IPAddress_1.Text.ToString, 10) >= 0) And (Convert.ToUInt64(TB_IPAddress_1.Text.ToString, 10) < 256)) Then
-                If ((Convert.ToUInt64(TB_IPAddress_2.Text.ToString, 10) >= 0) And (Convert.ToUInt64(TB_IPAddress_2.Text.ToString, 10) < 256)) Then
-                    If ((Convert.ToUInt64(TB_IPAddress_3.Text.ToString, 10) >= 0) And (Convert.ToUInt64(TB_IPAddress_3.Text.ToString, 10) < 256)) Then
+        If (UInt64.TryParse(TB_IPAddress_0.Text.ToString, ulIPPart) AndAlso (ulIPPart < 256)) Then
+            If (UInt64.TryParse(TB_IPAddress_1.Text.ToString, ulIPPart) AndAlso (ulIPPart < 256)) Then
+                If (UInt64.TryParse(TB_IPAddress_2.Text.ToString, ulIPPart) AndAlso (ulIPPart < 256)) Then
+                    If (UInt64.TryParse(TB_IPAddress_3.Text.ToString, ulIPPart) AndAlso (ulIPPart < 256)) Then
 
                         MX_Common.Url = "http://" + TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text + ":5555"
                         ' Both proxies use the same module address on port 5555.
@@ -232,8 +234,11 @@ Public Class IncCounterReadWriteClear
 
     Private Sub b_IC_InitCompare_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_IC_InitCompare.Click
 
-        ' 4294967295 is the largest unsigned 32-bit value (2^32 - 1).
-        If (Convert.ToInt64(TB_IC_CompareValue.Text) >= 1) And (Convert.ToUInt64(TB_IC_CompareValue.Text) <= 4294967295) Then
+        Dim lCompareValue As Int64
+
+        ' 4294967295 is the largest unsigned 32-bit value (2^32 - 1). Text that is no whole number
+        ' gets the same message as a value out of range.
+        If Int64.TryParse(TB_IC_CompareValue.Text, lCompareValue) AndAlso (lCompareValue >= 1) AndAlso (lCompareValue <= 4294967295) Then
             Try
                 RetValue = MSXE371x.IncCounterInitAndEnableCompareLogic(Convert.ToUInt64(TB_IC_CompareValue.Text), Convert.ToUInt32(LB_IC_CompareMode.SelectedValue), Convert.ToUInt32(LB_IC_SynchroTrigger.SelectedValue), &H0, &H0, syserno)
                 If RetValue <> 0 Then
@@ -315,6 +320,9 @@ Public Class IncCounterReadWriteClear
             ' passed here, low part before high part.
             Response = MSXE371x.IncCounterRead32BitValue(ulCounterValue, ulTimeStampLow, ulTimeStampHigh)
             If Response.iReturnValue <> 0 Then
+                ' Reading stops before the box, which pumps messages and would let each tick open
+                ' another one. Stop then releases the counter.
+                T_ReadValue.Enabled = False
                 MessageBox.Show("IncCounterRead32BitValue Error : " + Response.iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
             End If
@@ -327,6 +335,7 @@ Public Class IncCounterReadWriteClear
             strTimeStamp = "Time stamp: " + ConvertFromTime_T(ulTimeStampHigh).ToString + "." + MillisecondTime.ToString("D3") + "." + MicrosecondTime.ToString("D3")
             L_CounterInfo.Text = "Counter = " & ulCounterValue.ToString() + " (dec). " + strTimeStamp
         Catch ex As Exception
+            T_ReadValue.Enabled = False
             MessageBox.Show("IncCounterRead32BitValue Exception occur : " + ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
