@@ -27,7 +27,7 @@ HOST = "127.0.0.1"
 SOAP_PORT, DATA_PORT, EVENT_PORT = 5555, 8989, 6363
 MXCOMMON_NS = "http://tempuri.org/MXCommon.xsd"
 MSXE371X_NS = "http://tempuri.org/MSXE371x.xsd"
-EPERM, EBUSY, EINVAL = 1, 16, 22
+EPERM, EIO, EBUSY, EINVAL = 1, 5, 16, 22
 FULL_SCALE = 16777215          # 24-bit digital value
 REFRESH_HZ = 50                # auto refresh rate
 CALIBRATION_POLLS = 40         # polls a step that does not wait lasts
@@ -62,7 +62,7 @@ class Module:
             [1, "LVDT 2 mm", 0, 0, 1, 5000, 100, 3.5, 100.0, 2.0],
             [2, "Half bridge 5 mm", 0, 0, 2, 10000, 200, 3.0, 60.0, 5.0],
             [3, "LVDT 10 mm", 0, 0, 1, 2500, 150, 3.5, 30.0, 10.0],
-        ]
+        ][:args.types]
         self.temperature = None   # sensor, format, gain, frequency while initialised
         self.counter = None       # mode, option while initialised
         self.counter_value = 0
@@ -71,6 +71,7 @@ class Module:
         self.primary_ready = False
         self.calibration = None   # run: transducer, channel, status, polls, result
         self.calibrated = []      # (selection index, channel mask) of runs not saved yet
+        self.status_polls = 0
 
     # Simulated sensors -------------------------------------------------------------------
 
@@ -179,6 +180,8 @@ class Module:
             index = int(p["ulIndex"])
             if index >= len(self.types):
                 raise ModuleError(EINVAL)
+            if index == a.unreadable_type:
+                raise ModuleError(EIO)
             t = self.types[index]
             names = ["ulTransducerSelectionIndex", "pcName", "ulCalibrationStatus", "ulCalibratedChannels",
                      "ulType", "ulFrequency", "ulImpedance", "dVeff", "dSensibility", "dRange"]
@@ -287,6 +290,9 @@ class Module:
                                 "channel": channel, "mask": mask, "status": 1, "polls": 0, "result": 0}
             return []
         if op == "CalibrationGetCurrentStatus":
+            self.status_polls += 1
+            if self.status_polls == a.failed_status_poll:
+                raise ModuleError(EIO)
             status, channel, value = self.calibration_poll()
             return [("ulStatus", "ulong", status), ("ulChannel", "ulong", channel), ("ulDigitalValue", "ulong", value)]
         if op == "CalibrationNextStep":
@@ -417,6 +423,9 @@ def main():
     parser = argparse.ArgumentParser(description="Stand-in for the transducer module.")
     parser.add_argument("--temperature", type=float, default=25.0, help="external sensor temperature in C")
     parser.add_argument("--channels", type=int, default=4, help="number of analog channels")
+    parser.add_argument("--types", type=int, default=3, help="number of transducer types configured (0 to 3)")
+    parser.add_argument("--unreadable-type", type=int, default=-1, help="index of a transducer type whose record can't be read")
+    parser.add_argument("--failed-status-poll", type=int, default=0, help="number of the calibration status poll that fails")
     parser.add_argument("--open-channel", type=int, action="append", default=[], help="secondary channel wired open")
     parser.add_argument("--short-channel", type=int, action="append", default=[], help="secondary channel short-circuited")
     parser.add_argument("--primary-open", action="store_true", help="primary line open")

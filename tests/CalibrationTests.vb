@@ -13,6 +13,33 @@ Public Class CalibrationTests
     End Sub
 
     <Fact>
+    Public Sub ConnectWithALetterInTheAddressShowsThatPartsMessage()
+        Using ui As New FormDriver(New TransducerCalibration.TransducerCalibration())
+            ui.EnterAddress("127.0.0.l")
+            ui.Click("B_Connect")
+            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
+            Assert.Equal({"The IP address (part 4) you enter is not valid, please try again."}, ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConnectStopsAtATypeThatCannotBeRead()
+        Using module_ As New StandIn("--unreadable-type", "1"), ui = New FormDriver(New TransducerCalibration.TransducerCalibration()).AtStandIn("B_Connect")
+            Assert.Equal({"TransducerGetTypeInformation Error : -1"}, ui.Messages)
+            Assert.False(ui.Control(Of Button)("B_StartCalibration").Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConnectToAModuleWithoutTypesStillListsItsChannels()
+        Using module_ As New StandIn("--types", "0", "--channels", "2"), ui = New FormDriver(New TransducerCalibration.TransducerCalibration()).AtStandIn("B_Connect")
+            Assert.Equal("0", ui.Text("L_NbrOfTransducers"))
+            Assert.Equal("All,0,1", ui.Items("LB_Channel"))
+            Assert.Empty(ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FullRunWithNextStepAtEachPromptEndsCalibrated()
         Using module_ As New StandIn(), ui = New FormDriver(New TransducerCalibration.TransducerCalibration()).AtStandIn("B_Connect")
             ui.Control(Of ComboBox)("LB_TransducerList").SelectedIndex = 1
@@ -56,6 +83,17 @@ Public Class CalibrationTests
             End Using
             module_.Module371x().CalibrationGetCurrentStatus(status, 0, value)
             Assert.Equal({8UL, 1UL}, {status, value})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PollingPausesWhileAStatusErrorShowsThenGoesOn()
+        Using module_ As New StandIn("--failed-status-poll", "5"), ui = New FormDriver(New TransducerCalibration.TransducerCalibration()).AtStandIn("B_Connect")
+            Dim pollingBehindMessage = ui.RanBehindMessages("T_Calibration")
+            ui.Click("B_StartCalibration")
+            Assert.True(ui.WaitFor(Function() ui.Control(Of Button)("B_NextStep").Enabled))
+            Assert.Equal({"CalibrationGetCurrentStatus Error : -1"}, ui.Messages)
+            Assert.False(pollingBehindMessage())
         End Using
     End Sub
 End Class

@@ -334,7 +334,8 @@ Public Class TransducerCalibration
         Dim Type, Impedance, Frequency, SelectionIndex As ULong
         Dim CalibrationStatus, CalibratedChannels As ULong
         Dim lNbrOfType, lNbrOfChannel As ULong
-        Dim lIndex As ULong
+        Dim lIndex As Long
+        Dim ulIPPart As ULong
 
         Dim arrInput As ArrayList
         Dim Item As Long
@@ -351,13 +352,13 @@ Public Class TransducerCalibration
         Else
 
             'if the number entered is not between 0-256
-            If Convert.ToUInt64(Me.TB_IPAddress_0.Text.ToString, 10) >= 0 And (Convert.ToUInt64(Me.TB_IPAddress_0.Text.ToString, 10)) < 256 Then
+            If ULong.TryParse(Me.TB_IPAddress_0.Text.ToString, ulIPPart) AndAlso ulIPPart < 256 Then
 
-                If Convert.ToUInt64(Me.TB_IPAddress_1.Text.ToString, 10) >= 0 And (Convert.ToUInt64(Me.TB_IPAddress_1.Text.ToString, 10)) < 256 Then
+                If ULong.TryParse(Me.TB_IPAddress_1.Text.ToString, ulIPPart) AndAlso ulIPPart < 256 Then
 
-                    If Convert.ToUInt64(Me.TB_IPAddress_2.Text.ToString, 10) >= 0 And (Convert.ToUInt64(Me.TB_IPAddress_2.Text.ToString, 10)) < 256 Then
+                    If ULong.TryParse(Me.TB_IPAddress_2.Text.ToString, ulIPPart) AndAlso ulIPPart < 256 Then
 
-                        If Convert.ToUInt64(Me.TB_IPAddress_3.Text.ToString, 10) >= 0 And (Convert.ToUInt64(Me.TB_IPAddress_3.Text.ToString, 10)) < 256 Then
+                        If ULong.TryParse(Me.TB_IPAddress_3.Text.ToString, ulIPPart) AndAlso ulIPPart < 256 Then
 
                             ' Start stays disabled unless every call below succeeds. Only the end
                             ' of the success path enables it again.
@@ -394,19 +395,37 @@ Public Class TransducerCalibration
                             'Display the number of type
                             Me.L_NbrOfTransducers.Text = lNbrOfType.ToString
 
-                            For lIndex = 0 To lNbrOfType - 1 Step 1
+                            For lIndex = 0 To CLng(lNbrOfType) - 1 Step 1
 
-                                MSXE371x.TransducerGetTypeInformation(lIndex, _
-                                                                      SelectionIndex, _
-                                                                      ModuleNameArray, _
-                                                                      CalibrationStatus, _
-                                                                      CalibratedChannels, _
-                                                                      Type, _
-                                                                      Frequency, _
-                                                                      Impedance, _
-                                                                      Veff, _
-                                                                      Sensibility, _
-                                                                      Range)
+                                Try
+                                    Me.Response = MSXE371x.TransducerGetTypeInformation(lIndex, _
+                                                                                        SelectionIndex, _
+                                                                                        ModuleNameArray, _
+                                                                                        CalibrationStatus, _
+                                                                                        CalibratedChannels, _
+                                                                                        Type, _
+                                                                                        Frequency, _
+                                                                                        Impedance, _
+                                                                                        Veff, _
+                                                                                        Sensibility, _
+                                                                                        Range)
+
+                                    If Not (Response.iReturnValue = 0) Then
+
+                                        MessageBox.Show("TransducerGetTypeInformation Error : " & Response.iReturnValue.ToString, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+                                        Exit Sub
+
+                                    End If
+
+                                Catch ex As Exception
+
+                                    MessageBox.Show("TransducerGetTypeInformation Exception occur : " & ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+                                    Exit Sub
+
+                                End Try
+
                                 'Get all the transducer information
                                 Me.TranducerInformations(lIndex) = New TranducerInfo(SelectionIndex, _
                                                                                      Encoder.GetString(ModuleNameArray), _
@@ -438,13 +457,21 @@ Public Class TransducerCalibration
                             ' has finished decoding the transducer names.
                             MXResponse = Me.MX_Common.GetModuleType(ModuleNameArray)
 
+                            If Not (MXResponse.iReturnValue = 0) Then
+
+                                MessageBox.Show("GetModuleType Error : " & MXResponse.iReturnValue.ToString, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+                                Exit Sub
+
+                            End If
+
                             lNbrOfChannel = Me.ulGetNbrOfTransducerChannel(Encoder.GetString(ModuleNameArray))
 
                             arrInput = New ArrayList
                             ' 255 stands for "all channels". B_StartCalibration_Click tests for
                             ' this value and passes it on unchanged.
                             arrInput.Add(New ListData("All", 255))
-                            For Item = 0 To lNbrOfChannel - 1 Step 1
+                            For Item = 0 To CLng(lNbrOfChannel) - 1 Step 1
                                 arrInput.Add(New ListData(Item.ToString, Item))
                             Next
                             Me.LB_Channel.DisplayMember = "Item"
@@ -624,7 +651,11 @@ Public Class TransducerCalibration
 
             If Not (Response.iReturnValue = 0) Then
 
+                ' Polling pauses while the box shows, since the box pumps messages and each tick
+                ' would open another one. It goes on once the box is closed.
+                Me.T_Calibration.Enabled = False
                 MessageBox.Show("CalibrationGetCurrentStatus Error : " & Response.iReturnValue.ToString, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Me.T_Calibration.Enabled = True
 
                 Exit Sub
 
@@ -632,7 +663,9 @@ Public Class TransducerCalibration
 
         Catch ex As Exception
 
+            Me.T_Calibration.Enabled = False
             MessageBox.Show("CalibrationGetCurrentStatus Exception occur : " & ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Me.T_Calibration.Enabled = True
 
             Exit Sub
 
