@@ -34,6 +34,33 @@ Public Class AutoRefreshTests
     End Sub
 
     <Fact>
+    Public Sub ConnectToAModuleWithoutTypesStillEnablesItsChannels()
+        Using module_ As New StandIn("--types", "0", "--channels", "2"), ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
+            Assert.Equal("0", ui.Text("L_NbrOfTransducers"))
+            Assert.Equal({True, False}, {ui.Control(Of CheckBox)("CB_Channel1").Checked, ui.Control(Of CheckBox)("CB_Channel2").Checked})
+            Assert.Empty(ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConnectStopsAtATypeThatCannotBeRead()
+        Using module_ As New StandIn("--unreadable-type", "1"), ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
+            Assert.Equal({"TransducerGetTypeInformation Error : -1"}, ui.Messages)
+            Assert.False(ui.Control(Of Button)("B_StartSample").Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConnectWithALetterInTheAddressShowsThatPartsMessage()
+        Using ui As New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh())
+            ui.EnterAddress("127.O.0.1")
+            ui.Click("B_Connect")
+            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
+            Assert.Equal({"The IP address (part 2) you enter is not valid, please try again."}, ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SelectingATypeShowsItsInformation()
         Using module_ As New StandIn(), ui = New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh()).AtStandIn("B_Connect")
             ui.Control(Of ComboBox)("LB_TransducerList").SelectedIndex = 1
@@ -87,6 +114,19 @@ Public Class AutoRefreshTests
             Assert.True(ui.Control(Of Button)("B_StopSample").Enabled)
             Assert.Empty(ui.Messages)
             Assert.Equal(-1, module_.Module371x().IncCounterInitAndEnableCompareLogic(1, 0, 0, 0, 0, 0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ModuleLostDuringSoapReadingClosesTheSample()
+        Using ui As New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh())
+            Using module_ As New StandIn()
+                ui.AtStandIn("B_Connect").Click("B_StartSample")
+                RefreshCounter(ui)
+            End Using
+            Assert.True(ui.WaitFor(Function() ui.Messages.Any(Function(m) m.StartsWith("TransducerGetAllAutoRefreshValues Exception occur : "))))
+            Assert.True(ui.Control(Of Button)("B_StartSample").Enabled)
+            Assert.False(ui.Member(Of Timer)("ReadTimer").Enabled)
         End Using
     End Sub
 

@@ -920,6 +920,8 @@ Public Class TransducerAutoRefresh
         Dim ulAvailableNbrAnIn As ULong
         'Counter variable
         Dim ulFunctionLoop As ULong
+        'One field of the IP address
+        Dim ulIPPart As ULong
 
         'Test the IP address to an access to the SOAP server
         If TB_IPAddress_0.Text.ToString = "" Or TB_IPAddress_1.Text.ToString = "" Or TB_IPAddress_2.Text.ToString = "" Or TB_IPAddress_3.Text.ToString = "" Then
@@ -928,16 +930,16 @@ Public Class TransducerAutoRefresh
         End If
 
         ' Test if the first field of the IP address is correct
-        If (Convert.ToUInt64(TB_IPAddress_0.Text.ToString, 10) >= 0 And Convert.ToUInt64(TB_IPAddress_0.Text.ToString, 10) < 256) Then
+        If (ULong.TryParse(TB_IPAddress_0.Text.ToString, ulIPPart) AndAlso ulIPPart < 256) Then
 
             ' Test if the second field of the IP address is correct
-            If (Convert.ToUInt64(TB_IPAddress_1.Text.ToString, 10) >= 0 And Convert.ToUInt64(TB_IPAddress_1.Text.ToString, 10) < 256) Then
+            If (ULong.TryParse(TB_IPAddress_1.Text.ToString, ulIPPart) AndAlso ulIPPart < 256) Then
 
                 ' Test if the third field of the IP address is correct
-                If (Convert.ToUInt64(TB_IPAddress_2.Text.ToString, 10) >= 0 And Convert.ToUInt64(TB_IPAddress_2.Text.ToString, 10) < 256) Then
+                If (ULong.TryParse(TB_IPAddress_2.Text.ToString, ulIPPart) AndAlso ulIPPart < 256) Then
 
                     ' Test if the fourth field of the IP address is correct
-                    If (Convert.ToUInt64(TB_IPAddress_3.Text.ToString, 10) >= 0 And Convert.ToUInt64(TB_IPAddress_3.Text.ToString, 10) < 256) Then
+                    If (ULong.TryParse(TB_IPAddress_3.Text.ToString, ulIPPart) AndAlso ulIPPart < 256) Then
 
                         'The Ip addess of the MSX-E371x is correct
 
@@ -981,20 +983,35 @@ Public Class TransducerAutoRefresh
                         Dim ListTransducers As New ArrayList
                         L_NbrOfTransducers.Text = ulNbrOfType.ToString
 
-                        'Transducer type init 
-                        For ulFunctionLoop = 0 To ulNbrOfType - 1
+                        'Transducer type init (a module without types skips the loop, whose limit would be -1)
+                        If (ulNbrOfType > 0) Then
+                            For ulFunctionLoop = 0 To ulNbrOfType - 1
 
-                            'Read each transducer type informations
-                            MSXE371x.TransducerGetTypeInformation(ulFunctionLoop, ulSelectionIndex, byStringBuffer, ulCalibStatus, ulCalibratedChannels, ulModType,
-                                                             ulFrequency, ulImpedance, dVeff, dSensibility, dRange)
+                                Try
+                                    'Read each transducer type informations
+                                    Response = MSXE371x.TransducerGetTypeInformation(ulFunctionLoop, ulSelectionIndex, byStringBuffer, ulCalibStatus, ulCalibratedChannels, ulModType,
+                                                                                     ulFrequency, ulImpedance, dVeff, dSensibility, dRange)
 
-                            'Save the information transducer type
-                            TranducerInformations(CInt(ulFunctionLoop)) = New TranducerInfo(ulSelectionIndex, byAsciiEnc.GetString(byStringBuffer), ulCalibStatus, _
-                                                                                           ulCalibratedChannels, ulModType, ulFrequency, ulImpedance, _
-                                                                                           dVeff, dSensibility, dRange)
-                            'Save the transducer list for combo
-                            ListTransducers.Add(New ListData(byAsciiEnc.GetString(byStringBuffer), ulSelectionIndex))
-                        Next
+                                    ' Test the return value
+                                    If (Response.iReturnValue <> 0) Then
+                                        MessageBox.Show("TransducerGetTypeInformation Error : " + Response.iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                        Exit Sub
+                                    End If
+
+                                Catch ex As Exception
+                                    ' Display the exception
+                                    MessageBox.Show("TransducerGetTypeInformation Exception occur : " + ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                                    Exit Sub
+                                End Try
+
+                                'Save the information transducer type
+                                TranducerInformations(CInt(ulFunctionLoop)) = New TranducerInfo(ulSelectionIndex, byAsciiEnc.GetString(byStringBuffer), ulCalibStatus, _
+                                                                                               ulCalibratedChannels, ulModType, ulFrequency, ulImpedance, _
+                                                                                               dVeff, dSensibility, dRange)
+                                'Save the transducer list for combo
+                                ListTransducers.Add(New ListData(byAsciiEnc.GetString(byStringBuffer), ulSelectionIndex))
+                            Next
+                        End If
 
                         'Fill the combo with the transducer list.
                         LB_TransducerList.DataSource = ListTransducers
@@ -1005,6 +1022,10 @@ Public Class TransducerAutoRefresh
                         'First get the maximal number of analog input channel for this module
                         ' Ask the type of the connected transducer module
                         MXResponse = MX_Common.GetModuleType(byStringBuffer)
+                        If (MXResponse.iReturnValue <> 0) Then
+                            MessageBox.Show("GetModuleType Error : " + MXResponse.iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            Exit Sub
+                        End If
                         ' The third dash-separated field of the module type string gives the
                         ' number of analog inputs.
                         ulAvailableNbrAnIn = ulGetNbrOfTransducerChannel(byAsciiEnc.GetString(byStringBuffer))
@@ -1012,10 +1033,12 @@ Public Class TransducerAutoRefresh
                         ' The reported analog input count splits the eight boxes. With 4, boxes
                         ' 0-3 are enabled and checked and boxes 4-7 are disabled and cleared,
                         ' which keeps channels the module lacks out of ulChannelMask.
-                        For ulFunctionLoop = 0 To (ulAvailableNbrAnIn - 1)
-                            AutoRefreshChannels(ulFunctionLoop).Enabled = True
-                            AutoRefreshChannels(ulFunctionLoop).Checked = True
-                        Next
+                        If (ulAvailableNbrAnIn > 0) Then
+                            For ulFunctionLoop = 0 To (ulAvailableNbrAnIn - 1)
+                                AutoRefreshChannels(ulFunctionLoop).Enabled = True
+                                AutoRefreshChannels(ulFunctionLoop).Checked = True
+                            Next
+                        End If
 
                         'Disable the channel selection if not use.
                         For ulFunctionLoop = ulAvailableNbrAnIn To 7
@@ -1445,7 +1468,14 @@ Public Class TransducerAutoRefresh
 
 
         'Read all transducer channels
-        Result = MSXE371x.TransducerGetAllAutoRefreshValues(ulRefreshCounter, ulChannelData, ulTimeStamp_L, ulTimeStamp_H, ulIncCounter, ulExTemp)
+        Try
+            Result = MSXE371x.TransducerGetAllAutoRefreshValues(ulRefreshCounter, ulChannelData, ulTimeStamp_L, ulTimeStamp_H, ulIncCounter, ulExTemp)
+        Catch ex As Exception
+            ' A module that no longer answers closes the sample as an error code does.
+            B_StopSample_Click(sender, Nothing)
+            MessageBox.Show("TransducerGetAllAutoRefreshValues Exception occur : " + ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End Try
 
         ' Stop runs before the message box. The box keeps pumping messages, and with a 1 ms
         ' interval the read timer would otherwise keep polling behind it.
