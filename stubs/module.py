@@ -173,7 +173,7 @@ class Module:
         if op == "GetModuleType":
             return [("sModuleType", "bytes", self.module_type.encode("ascii").ljust(256, b"\0"))]
         if op == "Strerror":
-            return [("sArray", "bytes", os.strerror(int(p["iErrno"])).encode("ascii"))]
+            return [("sArray", "bytes", os.strerror(int(p["iErrno"])).encode("ascii").ljust(256, b"\0"))]
         if op == "TransducerGetNbrOfType":
             return [("ulValue", "ulong", len(self.types))]
         if op == "TransducerGetTypeInformation":
@@ -406,14 +406,19 @@ class DataHandler(socketserver.BaseRequestHandler):
 
 
 class EventHandler(socketserver.BaseRequestHandler):
-    """Sends an ioDriver event each second: format 0, length 2, kind 2, status (1: wiring OK)."""
+    """Sends an ioDriver event each second: format 0, length 2, kind 2, status (1: wiring OK).
+    With --split-events each byte goes in a segment of its own, as a network may split a frame."""
 
     def handle(self):
         args = self.server.module.args
+        self.request.setsockopt(socket.IPPROTO_TCP, socket.TCP_NODELAY, 1)
         while True:
             status = 0 if args.primary_open or args.primary_short or args.open_channel or args.short_channel else 1
+            frame = bytes([0, 2, 2, status])
             try:
-                self.request.sendall(bytes([0, 2, 2, status]))
+                for piece in ([frame[i:i + 1] for i in range(4)] if args.split_events else [frame]):
+                    self.request.sendall(piece)
+                    time.sleep(0.05 if args.split_events else 0)
             except OSError:
                 return
             time.sleep(1)
@@ -426,6 +431,7 @@ def main():
     parser.add_argument("--types", type=int, default=3, help="number of transducer types configured (0 to 3)")
     parser.add_argument("--unreadable-type", type=int, default=-1, help="index of a transducer type whose record can't be read")
     parser.add_argument("--failed-status-poll", type=int, default=0, help="number of the calibration status poll that fails")
+    parser.add_argument("--split-events", action="store_true", help="send each event byte in a segment of its own")
     parser.add_argument("--open-channel", type=int, action="append", default=[], help="secondary channel wired open")
     parser.add_argument("--short-channel", type=int, action="append", default=[], help="secondary channel short-circuited")
     parser.add_argument("--primary-open", action="store_true", help="primary line open")

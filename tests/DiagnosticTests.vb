@@ -12,6 +12,16 @@ Public Class DiagnosticTests
     End Sub
 
     <Fact>
+    Public Sub ConnectWithALetterInTheAddressShowsThatPartsMessage()
+        Using ui As New FormDriver(New TransducerDiagnostic.TransducerDiagnostic())
+            ui.EnterAddress("a.0.0.1")
+            ui.Click("B_Connect")
+            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
+            Assert.Equal({"The IP address (part 1) you enter is not valid, please try again."}, ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PrimaryInitThenConnectionTest()
         Using module_ As New StandIn(), ui = New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()).AtStandIn("B_Connect")
             ui.Click("B_PrimaryInitialisation")
@@ -71,6 +81,15 @@ Public Class DiagnosticTests
                 Assert.True(client.Connected)
             End Using
             Assert.False(client.Connected)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EventMonitoringReadsFramesSplitAcrossSegments()
+        Using module_ As New StandIn("--split-events"), ui = New FormDriver(New TransducerDiagnostic.TransducerDiagnostic()).AtStandIn("B_Connect")
+            ui.Click("B_StartEventMonitoring")
+            Assert.True(ui.WaitFor(Function() Text.RegularExpressions.Regex.Matches(ui.Text("TB_EventMonitor"), "ioDriver event received, Status :1").Count = 2, 5))
+            Assert.DoesNotContain("not recognized", ui.Text("TB_EventMonitor"))
         End Using
     End Sub
 End Class

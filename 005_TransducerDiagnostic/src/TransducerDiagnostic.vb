@@ -27,6 +27,10 @@ Public Class TransducerDiagnostic
     Dim bEventFormat(1) As Byte
     Dim bEventSize(255) As Byte
     ''' <summary>
+    ''' True from a frame's two header bytes until its payload is read.
+    ''' </summary>
+    Dim boHeaderRead As Boolean
+    ''' <summary>
     ''' The value in the first payload byte that marks an ioDriver event.
     ''' </summary>
     Private S_IODRIVER As Byte = 2
@@ -88,7 +92,7 @@ Public Class TransducerDiagnostic
 
     ''' <summary>
     ''' Translates a system error number through the module. Returns "unknown error" when Strerror
-    ''' itself fails. The whole 256-byte buffer is decoded as ASCII.
+    ''' itself fails. The 256-byte buffer is decoded as ASCII up to its first zero byte.
     ''' </summary>
     Private Function s_GetSysErrnoString(ByVal isyserrno As Integer) As String
         Dim errno(255) As Byte
@@ -96,7 +100,7 @@ Public Class TransducerDiagnostic
         Dim ReturnValue As MXCommon_WebReference.DefaultResponse
         ReturnValue = MX_Common.Strerror(isyserrno, errno)
         If ReturnValue.iReturnValue = 0 Then
-            Return txt.GetString(errno)
+            Return txt.GetString(errno).Split(Chr(0))(0)
         End If
         Return "unknown error"
     End Function
@@ -105,17 +109,18 @@ Public Class TransducerDiagnostic
         Dim txt As New System.Text.ASCIIEncoding()
         Dim ModuleType(255) As Byte
         Dim nbrOfTransducerChannel As ULong
+        Dim ulIPPart As ULong
 
         If (TB_IPAddress_0.Text.ToString()) = "" Or (TB_IPAddress_1.Text.ToString()) = "" Or (TB_IPAddress_2.Text.ToString()) = "" Or (TB_IPAddress_3.Text.ToString()) = "" Then
             MessageBox.Show("The IP address you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Return
         End If
-        ' Each of the four fields must parse as a base-10 number below 256. These conversions run
-        ' outside any Try.
-        If System.Convert.ToUInt64((TB_IPAddress_0.Text.ToString()), 10) >= 0 And System.Convert.ToUInt64((TB_IPAddress_0.Text.ToString()), 10) < 256 Then
-            If System.Convert.ToUInt64((TB_IPAddress_1.Text.ToString()), 10) >= 0 And System.Convert.ToUInt64((TB_IPAddress_1.Text.ToString()), 10) < 256 Then
-                If System.Convert.ToUInt64((TB_IPAddress_2.Text.ToString()), 10) >= 0 And System.Convert.ToUInt64((TB_IPAddress_2.Text.ToString()), 10) < 256 Then
-                    If System.Convert.ToUInt64((TB_IPAddress_3.Text.ToString()), 10) >= 0 And System.Convert.ToUInt64((TB_IPAddress_3.Text.ToString()), 10) < 256 Then
+        ' Each of the four fields must parse as a base-10 number below 256; the first that does
+        ' not gets its part's message.
+        If ULong.TryParse(TB_IPAddress_0.Text.ToString(), ulIPPart) AndAlso ulIPPart < 256 Then
+            If ULong.TryParse(TB_IPAddress_1.Text.ToString(), ulIPPart) AndAlso ulIPPart < 256 Then
+                If ULong.TryParse(TB_IPAddress_2.Text.ToString(), ulIPPart) AndAlso ulIPPart < 256 Then
+                    If ULong.TryParse(TB_IPAddress_3.Text.ToString(), ulIPPart) AndAlso ulIPPart < 256 Then
                         ' The test groups stay disabled until GetModuleType succeeds and the
                         ' channel list is built. Any failure below leaves them disabled.
                         GB_EventMonitoring.Enabled = False
@@ -148,7 +153,7 @@ Public Class TransducerDiagnostic
 
                         ' Channels are numbered 0 to n-1. The Long Value of each entry is what the
                         ' secondary tests send as the channel index.
-                        For lTmp = 0 To nbrOfTransducerChannel - 1
+                        For lTmp = 0 To CLng(nbrOfTransducerChannel) - 1
                             myList.Add(New ListData(lTmp.ToString(), lTmp))
                         Next
 
@@ -187,12 +192,12 @@ Public Class TransducerDiagnostic
                 ' initialisation returns 0.
                 B_PrimaryConnectionTest.Enabled = True
             Else
-                ' On error the log is overwritten here, not appended to as in the other handlers.
-                TB_DiagnosticStatus.Text = "TransducerInitPrimaryConnectionTest Error : " + RetValue.ToString()
+                TB_DiagnosticStatus.Text = TB_DiagnosticStatus.Text + "TransducerInitPrimaryConnectionTest Error : " + RetValue.ToString()
                 ' Only code -1 carries a system error number worth translating.
                 If (RetValue = -1) Then
                     TB_DiagnosticStatus.Text = TB_DiagnosticStatus.Text + " " + s_GetSysErrnoString(syserno)
                 End If
+                TB_DiagnosticStatus.Text = TB_DiagnosticStatus.Text + System.Environment.NewLine
             End If
         Catch ex As Exception
             MessageBox.Show("TransducerInitPrimaryConnectionTest Exception occur : " + ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -328,6 +333,7 @@ Public Class TransducerDiagnostic
 
         Try
             Socket = New TcpClient()
+            boHeaderRead = False
             ' Events arrive on a separate raw TCP connection to port 6363, apart from the web
             ' services.
             Socket.Connect(TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text, 6363)
@@ -339,6 +345,7 @@ Public Class TransducerDiagnostic
             B_StopEventMonitoring.Enabled = True
             B_StartEventMonitoring.Enabled = False
         Catch ex As Exception
+            Socket.Close()
             MessageBox.Show("Socket connection Exception occur : " + ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
@@ -353,16 +360,18 @@ Public Class TransducerDiagnostic
         Dim iNbrOfByteRead As Integer = 0
 
         Try
-            If Stream.DataAvailable Then
-                iNbrOfByteRead = Stream.Read(bEventFormat, 0, 1)
+            ' The two header bytes are read together, and the payload only once all of it has
+            ' arrived, so a frame split across TCP segments keeps its framing.
+            If Not boHeaderRead AndAlso Socket.Available >= 2 Then
+                Stream.Read(bEventFormat, 0, 1)
+                Stream.Read(bEventSize, 0, 1)
+                boHeaderRead = True
             End If
             ' bEventFormat and bEventSize are fields, so on a tick with no data they still hold
             ' the previous frame's bytes and are tested again.
             If bEventFormat(0) = 0 Then
-                If Stream.DataAvailable Then
-                    iNbrOfByteRead = Stream.Read(bEventSize, 0, 1)
-                End If
-                If Stream.DataAvailable Then
+                If boHeaderRead AndAlso Socket.Available >= bEventSize(0) Then
+                    boHeaderRead = False
                     ' bBuffer holds 101 bytes, so a length byte above 101 makes Read throw, and
                     ' the Catch below then stops monitoring.
                     iNbrOfByteRead = Stream.Read(bBuffer, 0, bEventSize(0))
