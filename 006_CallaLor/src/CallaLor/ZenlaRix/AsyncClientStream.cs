@@ -74,6 +74,8 @@ namespace CallaLor.ZenlaRix
 				return bStreamDataBuffer[WriteStreamIndex];
 			}
 
+			// Reception ends here, so a reader returns null once it has drained the ring.
+			Initialised= false;
 			MessageBox.Show("Sample buffer overflow", "MSX-E sample error", MessageBoxButtons.OK, MessageBoxIcon.Warning);
 
 			return null;
@@ -185,14 +187,14 @@ namespace CallaLor.ZenlaRix
 		}
 
 		/// <summary>
-		/// Blocks until a block is available; returns null once reception has stopped and nothing
-		/// was taken.
+		/// Blocks until a block is available; returns null once reception has stopped and every
+		/// received block was taken.
 		/// </summary>
 		public byte[] ReadData()
 		{
 			byte[] bOut= null;
 
-			while(Initialised && bOut == null)
+			while((Initialised || WriteStreamIndex != ReadStreamIndex) && bOut == null)
 			{
 				if(WriteStreamIndex != ReadStreamIndex)
 				{
@@ -211,7 +213,22 @@ namespace CallaLor.ZenlaRix
 
 			if(asyn.IsCompleted && Initialised)
 			{	
-				nStatus = sClient.EndReceive(asyn);				
+				// As in ClientThreadFct, a socket error ends the reception instead of escaping on
+				// the pool thread.
+				try
+				{
+					nStatus = sClient.EndReceive(asyn);
+				}
+				catch(Exception e)
+				{
+					if(Initialised)
+					{
+						Initialised= false;
+						receiveDone.Set();
+						MessageBox.Show("Socket reception exception occur : " + e.Message, "MSX-E sample error", MessageBoxButtons.OK, MessageBoxIcon.Warning);
+					}
+					return;
+				}
 				if(nStatus <= 0)
 				{
 					MessageBox.Show("MSX-E module have close the socket connection.\nThis stop the sample", "MSX-E sample error", MessageBoxButtons.OK, MessageBoxIcon.Warning);
