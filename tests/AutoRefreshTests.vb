@@ -55,7 +55,6 @@ Public Class AutoRefreshTests
         Using ui As New FormDriver(New TransducerAutoRefresh.TransducerAutoRefresh())
             ui.EnterAddress("127.O.0.1")
             ui.Click("B_Connect")
-            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
             Assert.Equal({"The IP address (part 2) you enter is not valid, please try again."}, ui.Messages)
         End Using
     End Sub

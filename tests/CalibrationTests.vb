@@ -17,7 +17,6 @@ Public Class CalibrationTests
         Using ui As New FormDriver(New TransducerCalibration.TransducerCalibration())
             ui.EnterAddress("127.0.0.l")
             ui.Click("B_Connect")
-            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
             Assert.Equal({"The IP address (part 4) you enter is not valid, please try again."}, ui.Messages)
         End Using
     End Sub

@@ -59,7 +59,6 @@ Public Class CounterTests
             Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
             ui.Control(Of TextBox)("TB_IC_CompareValue").Text = "-5"
             ui.Click("b_IC_InitCompare")
-            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 1))
             Assert.Equal({"The compare value to write must be comprised between 1 and 4294967295.",
                           "The compare value to write must be comprised between 1 and 4294967295."}, ui.Messages)
             Assert.True(ui.Control(Of Button)("b_IC_InitCompare").Enabled)
@@ -71,7 +70,6 @@ Public Class CounterTests
         Using ui As New FormDriver(New IncCounterReadWriteClear.IncCounterReadWriteClear())
             ui.EnterAddress("127.0.0.-1")
             ui.Click("B_StartSample")
-            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
             Assert.Equal({"The IP address (part 4) you enter is not valid, please try again."}, ui.Messages)
         End Using
     End Sub

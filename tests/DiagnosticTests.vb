@@ -16,7 +16,6 @@ Public Class DiagnosticTests
         Using ui As New FormDriver(New TransducerDiagnostic.TransducerDiagnostic())
             ui.EnterAddress("a.0.0.1")
             ui.Click("B_Connect")
-            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
             Assert.Equal({"The IP address (part 1) you enter is not valid, please try again."}, ui.Messages)
         End Using
     End Sub

@@ -62,7 +62,6 @@ Public Class TemperatureTests
             Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
             ui.EnterAddress("127.0.x.1")
             ui.Click("B_StartSample")
-            Assert.True(ui.WaitFor(Function() ui.Messages.Count > 1))
             Assert.Equal({"The IP address you enter is not valid, please try again.",
                           "The IP address (part 3) you enter is not valid, please try again."}, ui.Messages)
             Assert.True(ui.Control(Of Button)("B_StartSample").Enabled)
