@@ -211,8 +211,8 @@ Public Class IncCounterReadWriteClear
                 RetValue = MSXE371x.IncCounterRelease(syserno)
                 If RetValue <> 0 Then
                     MessageBox.Show("IncCounterRelease Error : " + RetValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    ' On an error the controls stay as they are, so the timer keeps reading and
-                    ' Stop can be tried again.
+                    ' On an error the controls stay as they are, so a running timer keeps reading
+                    ' and Stop can be tried again.
                     Return
                 End If
 
