@@ -38,15 +38,11 @@ Public Class ExtTemperatureRead
 
     Public Shared Function ConvertFromTime_T(ByVal time_t As System.Int64) As DateTime
         Dim startTime As New DateTime(1970, 1, 1, 0, 0, 0, 0)
-        Dim endTime As Object = Nothing
 
         ' A DateTime tick is 100 ns, so each second is 10,000,000 ticks. For example, 86400 gives
         ' 1970-01-02 00:00:00. The result's Kind is Unspecified, even though the count is from the
         ' 1970 UTC epoch.
-        Dim t As Long = startTime.Ticks + (time_t * 10000000)
-        Dim d As New DateTime(t)
-        endTime = d
-        ConvertFromTime_T = endTime
+        Return New DateTime(startTime.Ticks + (time_t * 10000000))
     End Function
 
     Private Sub ExtTemperatureRead_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -56,13 +52,13 @@ Public Class ExtTemperatureRead
 
         ' Each web call blocks for up to 2000 ms. The timer ticks on the UI thread, so a slow read
         ' freezes the form but ticks never overlap.
-        MX_Common.Timeout() = 2000
-        MSXE371x.Timeout() = 2000
+        MX_Common.Timeout = 2000
+        MSXE371x.Timeout = 2000
 
-        Dim List_Format As Object
-        Dim List_Frequency As Object
-        Dim List_Gain As Object
-        Dim List_Thermocouple As Object = New ArrayList
+        Dim List_Format As ArrayList
+        Dim List_Frequency As ArrayList
+        Dim List_Gain As ArrayList
+        Dim List_Thermocouple As New ArrayList
 
         List_Thermocouple.Add(New ListData("PT100", 100))
         List_Thermocouple.Add(New ListData("PT200", 200))
@@ -193,11 +189,8 @@ Public Class ExtTemperatureRead
     Private Sub T_ReadValue_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T_ReadValue.Tick
 
         Dim sTimeStamp As String
-        Dim ulMilliSecond As ULong = Nothing
-        Dim lNanoSecond As ULong = Nothing
-
-        ulMilliSecond = Nothing
-        lNanoSecond = Nothing
+        Dim ulMilliSecond As ULong
+        Dim ulMicroSecond As ULong
 
         Try
             Response = MSXE371x.ExternalTemperatureRead(ulTempValue, ulTimeStampHigh, ulTimeStampLow)
@@ -209,11 +202,11 @@ Public Class ExtTemperatureRead
                 MessageBox.Show("ExternalTemperatureRead Error : " & Response.iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Else
                 'Formate Date
-                ulMilliSecond = CULng(ulTimeStampLow \ 1000)
-                lNanoSecond = Convert.ToUInt64((ulTimeStampLow Mod 1000))
+                ulMilliSecond = ulTimeStampLow \ 1000
+                ulMicroSecond = ulTimeStampLow Mod 1000
 
                 ' D3 pads to at least three digits, so 7 is shown as 007.
-                sTimeStamp = "Time stamp: " + ConvertFromTime_T(ulTimeStampHigh).ToString + "." + ulMilliSecond.ToString("D3") + "." + lNanoSecond.ToString("D3")
+                sTimeStamp = "Time stamp: " + ConvertFromTime_T(ulTimeStampHigh).ToString + "." + ulMilliSecond.ToString("D3") + "." + ulMicroSecond.ToString("D3")
                 If (Convert.ToUInt32(LB_T_Format.SelectedValue)) = 0 Then
                     L_TemperatureInfo.Text = "External temperature = " + ulTempValue.ToString + " mOhm. " + sTimeStamp
                 ElseIf (Convert.ToUInt32(LB_T_Format.SelectedValue)) = 1 Then
