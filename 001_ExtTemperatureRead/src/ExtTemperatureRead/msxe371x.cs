@@ -100,10 +100,9 @@ namespace ExtTemperatureRead
             // A WebException from any network failure, not only a timeout, gives -4.
             try
             {
-                DefaultResponse ret = new DefaultResponse();
                 // The count is written by the call before the return value is checked, so on -2 it
                 // holds whatever the service returned.
-                ret = sysWeb.TransducerGetNbrOfType(out transducerTypeNumber);
+                DefaultResponse ret = sysWeb.TransducerGetNbrOfType(out transducerTypeNumber);
                 if (ret.iReturnValue != 0)
                 {
                     error = "The system returned an error when calling the MSXE371x__TransducerGetNbrOfType function." + Environment.NewLine;
@@ -265,10 +264,9 @@ namespace ExtTemperatureRead
 
             try
             {
-                DefaultResponse ret = new DefaultResponse();
                 // The outputs are written by the call before the return value is checked, so on -2
                 // they are not reset to 0. Use them only when the method returns 0.
-                ret = sysWeb.ExternalTemperatureRead(out value, out timeStampHigh, out timeStampLow);
+                DefaultResponse ret = sysWeb.ExternalTemperatureRead(out value, out timeStampHigh, out timeStampLow);
                 if (ret.iReturnValue != 0)
                 {
                     error = "The system returned an error when calling the MSXE371x__ExternalTemperatureRead function." + Environment.NewLine;
