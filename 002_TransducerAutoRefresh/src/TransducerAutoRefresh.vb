@@ -234,15 +234,15 @@ Public Class TransducerAutoRefresh
     ' Method to convert a 64-bit time stamp read from a byte buffer to a string
     Public Function ConvertFromTime_T(ByVal bBuffer() As Byte, ByVal iIndex As Integer) As String
 
-        Dim ulTmp1 As ULong
-        Dim ulTmp2 As ULong
+        Dim ulTimeStampHigh As ULong
+        Dim ulTimeStampLow As ULong
 
         ' The first 4 bytes are the seconds part and the next 4 the sub-second part. BitConverter
         ' reads both in the machine's byte order, and the buffer must hold 8 bytes from iIndex.
-        ulTmp1 = BitConverter.ToUInt32(bBuffer, iIndex)
-        ulTmp2 = BitConverter.ToUInt32(bBuffer, iIndex + 4)
+        ulTimeStampHigh = BitConverter.ToUInt32(bBuffer, iIndex)
+        ulTimeStampLow = BitConverter.ToUInt32(bBuffer, iIndex + 4)
 
-        Return ConvertFromTime_T(ulTmp1, ulTmp2)
+        Return ConvertFromTime_T(ulTimeStampHigh, ulTimeStampLow)
 
     End Function
 
@@ -250,11 +250,8 @@ Public Class TransducerAutoRefresh
 
     Public Function ConvertFromTime_T(ByVal time_t As Long) As DateTime
         Dim datetime As New DateTime(1970, 1, 1, 0, 0, 0, 0)
-        Dim lTemp As Long
         ' This converts seconds to 100 ns ticks: time_t 3600 gives 1970-01-01 01:00:00.
-        lTemp = datetime.Ticks + time_t * 10000000
-
-        Return New DateTime(lTemp)
+        Return New DateTime(datetime.Ticks + time_t * 10000000)
     End Function
 
     ''' <summary>
@@ -264,17 +261,17 @@ Public Class TransducerAutoRefresh
     ''' of 1,000,000 or more gives a longer first group.
     ''' </summary>
     Public Function ConvertFromTime_T(ByVal ulTimeStampHigh As ULong, ByVal ulTimeStampLow As ULong) As String
-        Dim ulSecond As ULong
-        Dim ulMSeconde As ULong
+        Dim ulMilliSecond As ULong
+        Dim ulMicroSecond As ULong
         Dim dateTime As New DateTime(1970, 1, 1, 0, 0, 0, 0)
         Dim lDisplay As Long
 
-        ulSecond = ulTimeStampLow \ 1000UL
-        ulMSeconde = ulTimeStampLow Mod 1000
+        ulMilliSecond = ulTimeStampLow \ 1000UL
+        ulMicroSecond = ulTimeStampLow Mod 1000
 
         lDisplay = dateTime.Ticks + ulTimeStampHigh * 10000000
 
-        Return New DateTime(lDisplay).ToString + "." + ulSecond.ToString("D3") + "." + ulMSeconde.ToString("D3")
+        Return New DateTime(lDisplay).ToString + "." + ulMilliSecond.ToString("D3") + "." + ulMicroSecond.ToString("D3")
 
     End Function
 
@@ -562,7 +559,7 @@ Public Class TransducerAutoRefresh
     Private Sub LB_IC_CompareMode_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LB_IC_CompareMode.SelectedIndexChanged
 
         ' Test the compare mode to see if a compare mode is enabled
-        TB_IC_CompareValue.Enabled = Convert.ToBoolean(Convert.ToInt32(LB_IC_CompareMode.SelectedValue) <> -1)
+        TB_IC_CompareValue.Enabled = (Convert.ToInt32(LB_IC_CompareMode.SelectedValue) <> -1)
         ' Enable the synchro trigger option combobox same as compare value text box
         LB_IC_SynchroTrigger.Enabled = TB_IC_CompareValue.Enabled
 
@@ -826,14 +823,14 @@ Public Class TransducerAutoRefresh
 
         ' Enable or disable the number sequence to acquire for each trigger
         'source != disabled and == sequence acquistion mode
-        TB_SequenceTrigger.Enabled = Convert.ToBoolean(LB_TriggerSource.SelectedValue) And Convert.ToBoolean(Convert.ToUInt32(LB_TriggerMode.SelectedValue) = 2)
+        TB_SequenceTrigger.Enabled = Convert.ToBoolean(LB_TriggerSource.SelectedValue) And (Convert.ToUInt32(LB_TriggerMode.SelectedValue) = 2)
 
 
         'Enable or disable the HW edge if the source = HW trigger
-        LB_HWEdge.Enabled = Convert.ToBoolean(Convert.ToUInt32(LB_TriggerSource.SelectedValue) = 1)
+        LB_HWEdge.Enabled = (Convert.ToUInt32(LB_TriggerSource.SelectedValue) = 1)
 
         'Enable or disable the HW trigger count if the source = HW trigger
-        TB_HTriggerCount.Enabled = Convert.ToBoolean(Convert.ToUInt32(LB_TriggerSource.SelectedValue) = 1)
+        TB_HTriggerCount.Enabled = (Convert.ToUInt32(LB_TriggerSource.SelectedValue) = 1)
 
         ' Verify if we need to enable the counter or counter compare part
         CounterManagement()
@@ -875,7 +872,7 @@ Public Class TransducerAutoRefresh
 
         ' Enable the counter manager if the incremental counter is enabling for the 
         ' data frame or if the counter compare logic is used.
-        GB_Counter.Enabled = CB_DataFrameIncCounter.Checked Or Convert.ToBoolean(Convert.ToUInt32(LB_TriggerSource.SelectedValue) = 4) Or Convert.ToBoolean(Convert.ToUInt32(LB_TriggerSource.SelectedValue) = 2)
+        GB_Counter.Enabled = CB_DataFrameIncCounter.Checked Or (Convert.ToUInt32(LB_TriggerSource.SelectedValue) = 4) Or (Convert.ToUInt32(LB_TriggerSource.SelectedValue) = 2)
 
         ' The compare group always follows the counter group, since compare logic is only set up
         ' after a successful counter init.
@@ -1463,8 +1460,8 @@ Public Class TransducerAutoRefresh
         Dim ulIncCounter As ULong
         ' Variable for time stamp if defined as enabled
         Dim ulTimeStamp_H, ulTimeStamp_L As ULong
-        Dim ulTime_Second As ULong
-        Dim ulTime_MSecond As ULong
+        Dim ulTime_MilliSecond As ULong
+        Dim ulTime_MicroSecond As ULong
 
 
         'Read all transducer channels
@@ -1495,10 +1492,10 @@ Public Class TransducerAutoRefresh
         If (CB_DataFrameTimeStamp.Checked) Then
             ' The high word is seconds since 1970; the low word is split into two 3-digit groups,
             ' as in ConvertFromTime_T.
-            ulTime_Second = ulTimeStamp_L \ 1000UL
-            ulTime_MSecond = ulTimeStamp_L Mod 1000
-            sLine = "Time stamp: " + ConvertFromTime_T(ulTimeStamp_H).ToString + "." + ulTime_Second.ToString("D3") + "." + _
-                ulTime_MSecond.ToString("D3")
+            ulTime_MilliSecond = ulTimeStamp_L \ 1000UL
+            ulTime_MicroSecond = ulTimeStamp_L Mod 1000
+            sLine = "Time stamp: " + ConvertFromTime_T(ulTimeStamp_H).ToString + "." + ulTime_MilliSecond.ToString("D3") + "." + _
+                ulTime_MicroSecond.ToString("D3")
         End If
 
         ' Verify if the external temparature is enabled and all it.
