@@ -330,7 +330,7 @@ Public Class IncCounterReadWriteClear
             ' The low part is split into two three-digit groups. For example, 123456 gives 123 and
             ' 456, shown as ".123.456". D3 pads 5 to "005".
             MillisecondTime = ulTimeStampLow \ 1000
-            MicrosecondTime = Convert.ToUInt64(ulTimeStampLow Mod 1000)
+            MicrosecondTime = ulTimeStampLow Mod 1000
 
             strTimeStamp = "Time stamp: " + ConvertFromTime_T(ulTimeStampHigh).ToString + "." + MillisecondTime.ToString("D3") + "." + MicrosecondTime.ToString("D3")
             L_CounterInfo.Text = "Counter = " & ulCounterValue.ToString() + " (dec). " + strTimeStamp
