@@ -237,7 +237,6 @@ Public Class TransducerCalibration
         Private myItem As String
         Private myValue As Long
         Public Sub New(ByVal strItem As String, ByVal lValue As Long)
-            MyBase.new()
             Me.myItem = strItem
             Me.myValue = lValue
         End Sub 'New
@@ -333,12 +332,12 @@ Public Class TransducerCalibration
         Dim Range, Sensibility, Veff As Double
         Dim Type, Impedance, Frequency, SelectionIndex As ULong
         Dim CalibrationStatus, CalibratedChannels As ULong
-        Dim lNbrOfType, lNbrOfChannel As ULong
+        Dim ulNbrOfType, ulNbrOfChannel As ULong
         Dim lIndex As Long
         Dim ulIPPart As ULong
 
         Dim arrInput As ArrayList
-        Dim Item As Long
+        Dim lChannel As Long
         Dim arrTransducerList As ArrayList
 
         'Test if the ip address entered is valid
@@ -370,7 +369,7 @@ Public Class TransducerCalibration
                             Me.MSXE371x.Url = Me.MX_Common.Url
 
                             Try
-                                Me.Response = MSXE371x.TransducerGetNbrOfType(lNbrOfType)
+                                Me.Response = MSXE371x.TransducerGetNbrOfType(ulNbrOfType)
 
                                 If Not (Response.iReturnValue = 0) Then
 
@@ -389,13 +388,13 @@ Public Class TransducerCalibration
                             End Try
 
                             'Allocate the array with the number of Type +1 because the array start at 0
-                            Me.TranducerInformations = New TranducerInfo(lNbrOfType) {}
+                            Me.TranducerInformations = New TranducerInfo(ulNbrOfType) {}
                             arrTransducerList = New ArrayList
 
                             'Display the number of type
-                            Me.L_NbrOfTransducers.Text = lNbrOfType.ToString
+                            Me.L_NbrOfTransducers.Text = ulNbrOfType.ToString
 
-                            For lIndex = 0 To CLng(lNbrOfType) - 1 Step 1
+                            For lIndex = 0 To CLng(ulNbrOfType) - 1 Step 1
 
                                 Try
                                     Me.Response = MSXE371x.TransducerGetTypeInformation(lIndex, _
@@ -465,14 +464,14 @@ Public Class TransducerCalibration
 
                             End If
 
-                            lNbrOfChannel = Me.ulGetNbrOfTransducerChannel(Encoder.GetString(ModuleNameArray))
+                            ulNbrOfChannel = Me.ulGetNbrOfTransducerChannel(Encoder.GetString(ModuleNameArray))
 
                             arrInput = New ArrayList
                             ' 255 stands for "all channels". B_StartCalibration_Click tests for
                             ' this value and passes it on unchanged.
                             arrInput.Add(New ListData("All", 255))
-                            For Item = 0 To CLng(lNbrOfChannel) - 1 Step 1
-                                arrInput.Add(New ListData(Item.ToString, Item))
+                            For lChannel = 0 To CLng(ulNbrOfChannel) - 1 Step 1
+                                arrInput.Add(New ListData(lChannel.ToString, lChannel))
                             Next
                             Me.LB_Channel.DisplayMember = "Item"
                             Me.LB_Channel.ValueMember = "Value"
