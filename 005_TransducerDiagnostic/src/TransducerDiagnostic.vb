@@ -149,12 +149,12 @@ Public Class TransducerDiagnostic
 
 
                         Dim myList As New ArrayList()
-                        Dim lTmp As Long
+                        Dim lChannel As Long
 
                         ' Channels are numbered 0 to n-1. The Long Value of each entry is what the
                         ' secondary tests send as the channel index.
-                        For lTmp = 0 To CLng(nbrOfTransducerChannel) - 1
-                            myList.Add(New ListData(lTmp.ToString(), lTmp))
+                        For lChannel = 0 To CLng(nbrOfTransducerChannel) - 1
+                            myList.Add(New ListData(lChannel.ToString(), lChannel))
                         Next
 
                         ' DisplayMember and ValueMember are set before DataSource. The bound list
@@ -423,7 +423,7 @@ Public Class TransducerDiagnostic
 
     End Sub
 
-    Private Sub New_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub TransducerDiagnostic_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' EventArgs is passed as Nothing; B_StopEventMonitoring_Click does not read it.
         B_StopEventMonitoring_Click(sender, Nothing)
     End Sub
